@@ -1,0 +1,55 @@
+Partial Class Preferences1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents RGBBoxC2 As System.Windows.Forms.TextBox
+    Friend WithEvents ColorButton2a As System.Windows.Forms.Button
+    Friend WithEvents ColorButton2b As System.Windows.Forms.Button
+    Friend WithEvents RGBBoxC1 As System.Windows.Forms.TextBox
+    Friend WithEvents ColorButton1a As System.Windows.Forms.Button
+    Friend WithEvents ColorButton1b As System.Windows.Forms.Button
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents RGBBoxC3 As System.Windows.Forms.TextBox
+    Friend WithEvents ColorButton3a As System.Windows.Forms.Button
+    Friend WithEvents ColorButton3b As System.Windows.Forms.Button
+    Friend WithEvents DefaultButtonB3 As System.Windows.Forms.Button
+    Friend WithEvents DefaultButtonB2 As System.Windows.Forms.Button
+    Friend WithEvents DefaultButtonB1 As System.Windows.Forms.Button
+    Friend WithEvents TrackBarB2 As System.Windows.Forms.TrackBar
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents TSizeBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents DefaultButtonB4 As System.Windows.Forms.Button
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents RGBBoxC4 As System.Windows.Forms.TextBox
+    Friend WithEvents ColorButton4a As System.Windows.Forms.Button
+    Friend WithEvents ColorButton4b As System.Windows.Forms.Button
+    Friend WithEvents DefaultButtonB5 As System.Windows.Forms.Button
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents RGBBoxC5 As System.Windows.Forms.TextBox
+    Friend WithEvents ColorButton5a As System.Windows.Forms.Button
+    Friend WithEvents ColorButton5b As System.Windows.Forms.Button
+    Friend WithEvents DefaultButtonB6 As System.Windows.Forms.Button
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents ColorButton6a As System.Windows.Forms.Button
+    Friend WithEvents RGBBoxC6 As System.Windows.Forms.TextBox
+    Friend WithEvents ColorButton6b As System.Windows.Forms.Button
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents TrackBarD1 As System.Windows.Forms.TrackBar
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents VlineBoxD2 As System.Windows.Forms.TextBox
+    Friend WithEvents BorderBoxD1 As System.Windows.Forms.TextBox
+    Friend WithEvents TrackBarD2 As System.Windows.Forms.TrackBar
+End Class
