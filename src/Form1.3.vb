@@ -517,11 +517,11 @@ Partial Public Class Form1
         ToolButton3.BackgroundImage = My.Resources.ToolLabel32a
     End Sub
 
-    Private Sub ToolButton4_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ToolButton4_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ToolButton4.MouseDown
         ToolButton4.BackgroundImage = My.Resources.ToolRTF32b
     End Sub
 
-    Private Sub ToolButton4_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ToolButton4_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ToolButton4.MouseUp
         ToolButton4.BackgroundImage = My.Resources.ToolRTF32a
     End Sub
 

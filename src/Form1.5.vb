@@ -161,6 +161,7 @@ Partial Public Class Form1
             AddHandler MyPictBox(i).MouseMove, AddressOf MyPictBox_MouseMove
             MyPictBox(i).Parent = PictureBox1
             MyPictBox(i).BackColor = Color.Transparent
+            MyPictBox(i).ContextMenuStrip = ContextMenuStrip2
             PictureBox1.Controls.Add(MyPictBox(i))
         Next
     End Sub

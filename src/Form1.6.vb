@@ -144,7 +144,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub PictureDeleteAllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PictureDeleteAllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureDeleteAllToolStripMenuItem.Click
         DelAllPictures()
 
     End Sub

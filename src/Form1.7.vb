@@ -98,7 +98,7 @@ Partial Public Class Form1
             PictureBox1.Controls.Add(MyDelButton2(i))
         Next
     End Sub
-    Private Sub DelPictT2_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DelPictT2_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DelPictT2.Tick
         For i = 0 To (dNum2 - 1)
             MyDelButton2(i).Visible = False
         Next
@@ -163,7 +163,7 @@ Partial Public Class Form1
             PictureBox1.Controls.Add(MyRText(i))
         Next
     End Sub
-    Private Sub ToolButton4_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolButton4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolButton4.Click
         ListView1.Focus() 'ALLOWS UNFOCUS TEXTBOX
         ' Blank, reusable rows count toward this limit too. Once ListView4 has rNum rows, no box
         ' can be added even if some rows are blank.

@@ -331,20 +331,20 @@ Partial Public Class Form1
     Public Function xGetFName1(ByVal f As String) As String
         Return Path.GetFileName(f)
     End Function
-    Private Sub OpenT1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenT1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenT1.Tick
         Label0.ForeColor = Color.LightGray
         OpenT1.Enabled = False
     End Sub
 
-    Private Sub Label0_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Label0_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label0.MouseClick
         Label0.Visible = False
     End Sub
 
-    Private Sub Label0_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Label0_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label0.MouseEnter
         Label0.Cursor = Cursors.Hand
     End Sub
 
-    Private Sub Label0_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Label0_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label0.MouseLeave
         Label0.Cursor = Cursors.Default
     End Sub
 

@@ -23,6 +23,7 @@ Public Class StartTests
                    doc.Root.Element("Set14").Value = "10, 20, 30"
                    doc.Root.Element("Set08").Value = "1"
                    doc.Root.Element("WinWidth").Value = "900"
+                   doc.Root.Element("WinLeft").Value = "100"
                    doc.Save(f.settingsxml0)
                    Ui.Fresh()
                    f = Ui.Main
@@ -31,6 +32,7 @@ Public Class StartTests
                    Assert.NotNull(f.MediaAlongToolStripMenuItem.Image)
                    Assert.Null(f.MediaNotAlongToolStripMenuItem.Image)
                    Assert.Equal(900, f.Width)
+                   Assert.Equal(100, f.Left)
                End Sub)
     End Sub
 

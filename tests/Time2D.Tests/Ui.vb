@@ -30,18 +30,32 @@ Public Module Ui
         Marshal = made
     End Sub
 
-    ''' <summary>Runs the action on the UI thread; its exceptions and failed asserts come back here.</summary>
+    ''' <summary>
+    ''' Runs the action on the UI thread; its exceptions and failed asserts come back here. A dialog
+    ''' that no test answers is closed after a minute, and the test fails with its text.
+    ''' </summary>
     Public Sub Run(ByVal action As Action)
         If Marshal Is Nothing Then Start()
         Dim err As ExceptionDispatchInfo = Nothing
-        Marshal.Invoke(New MethodInvoker(Sub()
-                                             Try
-                                                 action()
-                                             Catch ex As Exception
-                                                 err = ExceptionDispatchInfo.Capture(ex)
-                                             End Try
-                                         End Sub))
+        Dim done = Marshal.BeginInvoke(New MethodInvoker(Sub()
+                                                             Try
+                                                                 action()
+                                                             Catch ex As Exception
+                                                                 err = ExceptionDispatchInfo.Capture(ex)
+                                                             End Try
+                                                         End Sub))
+        Dim left As String = ""
+        If Not done.AsyncWaitHandle.WaitOne(60000) Then
+            Marshal.BeginInvoke(New MethodInvoker(Sub()
+                                                      For Each d In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                                          left &= d.Text & ": " & String.Join(" ", FindAll(Of Label)(d).Select(Function(l) l.Text)) & " "
+                                                          d.Close()
+                                                      Next
+                                                  End Sub))
+            done.AsyncWaitHandle.WaitOne()
+        End If
         If err IsNot Nothing Then err.Throw()
+        If left <> "" Then Throw New TimeoutException("A dialog was left open: " & left)
     End Sub
 
     Public ReadOnly Property Main As Global.Time2D.Form1
@@ -73,8 +87,101 @@ Public Module Ui
         Global.Time2D.My.MyProject.Forms.Form4 = Nothing
         Global.Time2D.My.MyProject.Forms.Preferences1 = Nothing
         If deleteSettings Then File.Delete(Path.Combine(ConfigHome, "BelteZo", "Time2D", "Settings.xml"))
+        ' Mono moves each later main window to a cascaded default place before its Load runs, which
+        ' the program's own single window never sees; a manual start position keeps it in place.
+        Main.StartPosition = FormStartPosition.Manual
         Main.Show()
         Pump(300)
+    End Sub
+
+    ''' <summary>
+    ''' Answers the next modal dialog (a message box, a file, folder or colour dialog) while the action
+    ''' that opens it runs: answer gets the dialog's form.
+    ''' </summary>
+    Public Sub Answer(ByVal answer As Action(Of Form), ByVal opens As Action)
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               Dim d = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Modal)
+                               If d Is Nothing Then Return
+                               t.Stop()
+                               answer(d)
+                           End Sub
+        t.Start()
+        Try
+            opens()
+        Finally
+            t.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>Clicks the button of a form (or dialog) that shows the text.</summary>
+    Public Sub Press(ByVal f As Control, ByVal text As String)
+        FindAll(Of Button)(f).First(Function(b) b.Text.Replace("&", "") = text).PerformClick()
+    End Sub
+
+    Public Function FindAll(Of T As Control)(ByVal c As Control) As List(Of T)
+        Dim found As New List(Of T)
+        For Each k As Control In c.Controls
+            If TypeOf k Is T Then found.Add(DirectCast(k, T))
+            found.AddRange(FindAll(Of T)(k))
+        Next
+        Return found
+    End Function
+
+    ''' <summary>Answers a file dialog with the path and its Open or Save button.</summary>
+    Public Sub ChooseFile(ByVal file As String, ByVal opens As Action)
+        Answer(Sub(d)
+                   FindAll(Of ComboBox)(d).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                   Press(d, d.Text)
+               End Sub, opens)
+    End Sub
+
+    ''' <summary>Raises a control's event as the user's action does, through its On... method.</summary>
+    Public Sub Raise(ByVal c As Control, ByVal onEvent As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(onEvent, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, New Object() {e})
+    End Sub
+
+    Public Sub ClickOn(ByVal c As Control, Optional ByVal button As MouseButtons = MouseButtons.Left)
+        Raise(c, "OnMouseClick", New MouseEventArgs(button, 1, 5, 5, 0))
+    End Sub
+
+    ''' <summary>The control that the program made under the name, on the work area.</summary>
+    Public Function Item(ByVal name As String) As Control
+        Return Main.PictureBox1.Controls(name)
+    End Function
+
+    ''' <summary>File > New Project, answered in the New dialog with a period ("d", "m", "y") and a start date.</summary>
+    Public Sub NewProject(ByVal period As String, ByVal start As Date)
+        Main.NewToolStripMenuItem.PerformClick()
+        Dim f3 = Global.Time2D.My.MyProject.Forms.Form3
+        Select Case period
+            Case "d" : f3.RadioButton1a.Checked = True
+            Case "m" : f3.RadioButton1b.Checked = True
+            Case "y" : f3.RadioButton1c.Checked = True
+        End Select
+        f3.MonthCalendar1.SetDate(start)
+        Pump(300)
+        f3.OkayButton1.PerformClick()
+        Pump(100)
+    End Sub
+
+    ''' <summary>A picture file of the size, in the tests' folder.</summary>
+    Public Function ImageFile(ByVal name As String, ByVal w As Integer, ByVal h As Integer) As String
+        Dim file As String = Path.Combine(ConfigHome, "pictures", name)
+        Directory.CreateDirectory(Path.GetDirectoryName(file))
+        Using b As New Bitmap(w, h)
+            Using g = Graphics.FromImage(b)
+                g.Clear(Color.SteelBlue)
+            End Using
+            b.Save(file, Imaging.ImageFormat.Png)
+        End Using
+        Return file
+    End Function
+
+    ''' <summary>Picture > Open Picture, answered in the file dialog with the file.</summary>
+    Public Sub AddPicture(ByVal file As String)
+        ChooseFile(file, Sub() Main.PictureOpenToolStripMenuItem.PerformClick())
+        Pump(50)
     End Sub
 
 End Module
