@@ -44,7 +44,7 @@ Partial Public Class Form1
             ' The chosen file is never written itself; only its name and directory are used. For
             ' "C:\Docs\trip.t2r" this is "C:\Docs\trip", and the XML goes to
             ' "C:\Docs\trip\trip.t2v".
-            Dim wFolderToCreate As String = wDirectory & "\" & wFName2
+            Dim wFolderToCreate As String = System.IO.Path.Combine(wDirectory, wFName2)
 
             ' An existing folder stops the export, so nothing from an earlier export is
             ' overwritten. The same folder also blocks a retry after a failed export.
@@ -53,8 +53,8 @@ Partial Public Class Form1
                 Me.Cursor = Windows.Forms.Cursors.Default
             Else
                 My.Computer.FileSystem.CreateDirectory(wFolderToCreate)
-                My.Computer.FileSystem.CreateDirectory(wFolderToCreate & "\" & "images")
-                Dim t As New XmlTextWriter(wFolderToCreate & "\" & wFName2 & ".t2v", System.Text.Encoding.UTF8)
+                My.Computer.FileSystem.CreateDirectory(System.IO.Path.Combine(wFolderToCreate, "images"))
+                Dim t As New XmlTextWriter(System.IO.Path.Combine(wFolderToCreate, wFName2 & ".t2v"), System.Text.Encoding.UTF8)
 
                 Try
                     ' SaveSettings runs inside the Try, so a failure there is reported the same
@@ -104,7 +104,7 @@ Partial Public Class Form1
                             nImage = Rescale(foImg, fwidth, fheight)
                             ' Only the source file name is kept, so two images with the same name
                             ' from different folders map to the same path under "images".
-                            Dim ffile3 As String = wFolderToCreate & "\" & "images" & "\" & xGetFName2(ffile1) & "." & ext1
+                            Dim ffile3 As String = System.IO.Path.Combine(wFolderToCreate, "images", xGetFName2(ffile1) & "." & ext1)
                             ' Matches are exact lowercase strings. Any other extension, including
                             ' "JPG" or "Png", takes the PNG branch but keeps its own extension in
                             ' the file name.

@@ -203,7 +203,7 @@ Partial Public Class Form1
         MyPictBox(k).BringToFront()
         MyPictBox(k).Visible = True
 
-        dVisible1(k, 50 + (k * 10), 50 + (k * 10))
+        dVisible1(k, MyPictBox(k).Left, MyPictBox(k).Top)
         PictureBox1.Refresh()
     End Sub
 
@@ -245,7 +245,7 @@ Partial Public Class Form1
         MyPictBox(k).BringToFront()
         MyPictBox(k).Visible = True
 
-        dVisible1(k, x + (k * 10), y + (k * 10))
+        dVisible1(k, MyPictBox(k).Left, MyPictBox(k).Top)
         PictureBox1.Refresh()
     End Sub
 

@@ -203,22 +203,22 @@ Partial Public Class Form1
             v = Nothing
             n = ListView4.Items.Count - 1
         Else
-            ' Columns 5 to 12 of a reused row keep the values they held before.
+            ' A reused row gets the same values as a new one, in its columns 0 to 14.
             ListView4.Items(n).SubItems(0).Text = "200"
             ListView4.Items(n).SubItems(1).Text = "120"
             ListView4.Items(n).SubItems(2).Text = "10"
             ListView4.Items(n).SubItems(3).Text = "10"
             ListView4.Items(n).SubItems(4).Text = "0"
+            ListView4.Items(n).SubItems(5).Text = "0"
+            ListView4.Items(n).SubItems(6).Text = "0"
+            ListView4.Items(n).SubItems(7).Text = "0"
+            ListView4.Items(n).SubItems(8).Text = "0"
+            ListView4.Items(n).SubItems(9).Text = "0"
+            ListView4.Items(n).SubItems(10).Text = "0"
+            ListView4.Items(n).SubItems(11).Text = "0"
+            ListView4.Items(n).SubItems(12).Text = "0"
             ListView4.Items(n).SubItems(13).Text = "0"
             ListView4.Items(n).SubItems(14).Text = "0"
-            ListView4.Items(n).SubItems(15).Text = "0"
-            ListView4.Items(n).SubItems(16).Text = "0"
-            ListView4.Items(n).SubItems(17).Text = "0"
-            ListView4.Items(n).SubItems(18).Text = "0"
-            ListView4.Items(n).SubItems(18).Text = "0"
-            ListView4.Items(n).SubItems(20).Text = "0"
-            ListView4.Items(n).SubItems(21).Text = "0"
-            ListView4.Items(n).SubItems(22).Text = "0"
         End If
         MyRText(n).Visible = True
         ' The offset grows with the index. For example, n = 3 places the box at (213,23).
@@ -320,8 +320,8 @@ Partial Public Class Form1
                 ListView4.Items(c).SubItems(2).Text = MyRText(c).Location.X
                 ListView4.Items(c).SubItems(3).Text = MyRText(c).Location.Y
                 If Form4Box1.Text = "1" Then
-                    Form4.XBoxC1.Text = MyRText(c).Location.X
-                    Form4.YBoxC1.Text = MyRText(c).Location.Y
+                    Form4.XBoxD1.Text = MyRText(c).Location.X
+                    Form4.YBoxD1.Text = MyRText(c).Location.Y
                 End If
             Catch ex As Exception
             End Try

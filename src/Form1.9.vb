@@ -408,7 +408,6 @@ Partial Public Class Form1
                 ' sees the loaded counters, colours and sizes.
                 xTimeline()
 
-                xCreate()
                 pCreate()
                 dCreate1()
                 tCreate()

@@ -229,8 +229,7 @@ Partial Public Class Form4
         If ColorPicker.ShowDialog = DialogResult.OK Then 'Open the Color Picker.
             ColorButton1a.BackColor = ColorPicker.Color 'Set the background color of the button.
             ColorButton1b.BackColor = ColorPicker.Color 'Set the background color of the other button.
-            ' The picker writes "R,G,B" with no spaces, while DefaultButtonB1 and DefaultButtonB2
-            ' write the text with spaces. Subitems 8 and 9 can therefore hold either form.
+            ' The picker, DefaultButtonB1 and DefaultButtonB2 all write "R,G,B" with no spaces.
             RGBBoxC1.Text = ColorPicker.Color.R.ToString & "," & ColorPicker.Color.G.ToString & "," & ColorPicker.Color.B.ToString 'Display the RGB value.
         End If
 
@@ -305,12 +304,10 @@ Partial Public Class Form4
 
     Private Sub DefaultButtonB1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefaultButtonB1.Click
         Dim DefaultColor As System.Drawing.Color
-        ' The RGB text set below is fixed and not derived from Form1.pColor2, so it does not
-        ' follow that colour.
         DefaultColor = Form1.pColor2
         ColorButton1a.BackColor = DefaultColor
         ColorButton1b.BackColor = DefaultColor
-        RGBBoxC1.Text = "250, 250, 250"
+        RGBBoxC1.Text = DefaultColor.R.ToString & "," & DefaultColor.G.ToString & "," & DefaultColor.B.ToString
 
 
         Try
@@ -342,12 +339,10 @@ Partial Public Class Form4
 
     Private Sub DefaultButtonB2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefaultButtonB2.Click
         Dim DefaultColor As System.Drawing.Color
-        ' The RGB text set below is fixed and not derived from Form1.Color1, so it does not follow
-        ' that colour.
         DefaultColor = Form1.Color1
         ColorButton2a.BackColor = DefaultColor
         ColorButton2b.BackColor = DefaultColor
-        RGBBoxC2.Text = "255, 128, 0"
+        RGBBoxC2.Text = DefaultColor.R.ToString & "," & DefaultColor.G.ToString & "," & DefaultColor.B.ToString
 
         Try
             Dim BackGroundColor1, BackGroundColor2 As System.Drawing.Color

@@ -95,16 +95,18 @@ Public Module Ui
     End Sub
 
     ''' <summary>
-    ''' Answers the next modal dialog (a message box, a file, folder or colour dialog) while the action
-    ''' that opens it runs: answer gets the dialog's form.
+    ''' Answers the modal dialogs (message boxes, file, folder or colour dialogs) that the action opens,
+    ''' in turn: each answer gets its dialog's form.
     ''' </summary>
-    Public Sub Answer(ByVal answer As Action(Of Form), ByVal opens As Action)
+    Public Sub Answer(ByVal opens As Action, ByVal ParamArray answers() As Action(Of Form))
+        Dim waiting As New Queue(Of Action(Of Form))(answers)
+        Dim last As Form = Nothing
         Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
-                               Dim d = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Modal)
-                               If d Is Nothing Then Return
-                               t.Stop()
-                               answer(d)
+                               Dim d = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Modal AndAlso f IsNot last)
+                               If d Is Nothing OrElse waiting.Count = 0 Then Return
+                               last = d
+                               waiting.Dequeue()(d)
                            End Sub
         t.Start()
         Try
@@ -113,6 +115,16 @@ Public Module Ui
             t.Dispose()
         End Try
     End Sub
+
+    Public ReadOnly Yes As Action(Of Form) = Sub(d) Press(d, "Yes")
+
+    ''' <summary>The answer to a file dialog: the path, then its Open or Save button.</summary>
+    Public Function FileAnswer(ByVal file As String) As Action(Of Form)
+        Return Sub(d)
+                   FindAll(Of ComboBox)(d).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                   FindAll(Of Button)(d).First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
+               End Sub
+    End Function
 
     ''' <summary>Clicks the button of a form (or dialog) that shows the text.</summary>
     Public Sub Press(ByVal f As Control, ByVal text As String)
@@ -127,14 +139,6 @@ Public Module Ui
         Next
         Return found
     End Function
-
-    ''' <summary>Answers a file dialog with the path and its Open or Save button.</summary>
-    Public Sub ChooseFile(ByVal file As String, ByVal opens As Action)
-        Answer(Sub(d)
-                   FindAll(Of ComboBox)(d).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
-                   Press(d, d.Text)
-               End Sub, opens)
-    End Sub
 
     ''' <summary>Raises a control's event as the user's action does, through its On... method.</summary>
     Public Sub Raise(ByVal c As Control, ByVal onEvent As String, ByVal e As EventArgs)
@@ -180,7 +184,25 @@ Public Module Ui
 
     ''' <summary>Picture > Open Picture, answered in the file dialog with the file.</summary>
     Public Sub AddPicture(ByVal file As String)
-        ChooseFile(file, Sub() Main.PictureOpenToolStripMenuItem.PerformClick())
+        Answer(Sub() Main.PictureOpenToolStripMenuItem.PerformClick(), FileAnswer(file))
+        Pump(50)
+    End Sub
+
+    ''' <summary>A path in the tests' folder (whose folder exists) for a file that the test writes.</summary>
+    Public Function NewFile(ByVal name As String) As String
+        Dim folder As String = Path.Combine(ConfigHome, "files", Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Return Path.Combine(folder, name)
+    End Function
+
+    ''' <summary>File > Save As, answered with the file.</summary>
+    Public Sub SaveAs(ByVal file As String)
+        Answer(Sub() Main.SaveAsToolStripMenuItem.PerformClick(), FileAnswer(file))
+    End Sub
+
+    ''' <summary>File > Open Project on a running project: Yes to the question, then the file.</summary>
+    Public Sub OpenProject(ByVal file As String)
+        Answer(Sub() Main.OpenToolStripMenuItem1.PerformClick(), Yes, FileAnswer(file))
         Pump(50)
     End Sub
 
