@@ -5,7 +5,7 @@ Public Class StartTests
     <Fact>
     Public Sub StartMakesTheMissingSettingsFileWithItsDefaultsAndASecondStartReadsItBack()
         Ui.Run(Sub()
-                   Ui.Fresh(deleteSettings:=True)
+                   Ui.Fresh()
                    Dim f = Ui.Main
                    Dim doc = XDocument.Load(f.settingsxml0)
                    Assert.Equal("/", doc.Root.Element("Set12").Value)
@@ -25,7 +25,7 @@ Public Class StartTests
                    doc.Root.Element("WinWidth").Value = "900"
                    doc.Root.Element("WinLeft").Value = "100"
                    doc.Save(f.settingsxml0)
-                   Ui.Fresh()
+                   Ui.Fresh(keepSettings:=True)
                    f = Ui.Main
                    Assert.Equal(200, f.tWidth)
                    Assert.Equal(Color.FromArgb(10, 20, 30).ToArgb(), f.PictureBox1.BackColor.ToArgb())

@@ -75,9 +75,10 @@ Public Module Ui
 
     ''' <summary>
     ''' Starts the main window anew, as the program starts it, after dropping every window of the
-    ''' run before; with deleteSettings the settings file is missing at the start.
+    ''' test before; the settings file is missing at the start (made with its defaults) unless
+    ''' keepSettings.
     ''' </summary>
-    Public Sub Fresh(Optional ByVal deleteSettings As Boolean = False)
+    Public Sub Fresh(Optional ByVal keepSettings As Boolean = False)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             f.Dispose()
         Next
@@ -86,7 +87,7 @@ Public Module Ui
         Global.Time2D.My.MyProject.Forms.Form3 = Nothing
         Global.Time2D.My.MyProject.Forms.Form4 = Nothing
         Global.Time2D.My.MyProject.Forms.Preferences1 = Nothing
-        If deleteSettings Then File.Delete(Path.Combine(ConfigHome, "BelteZo", "Time2D", "Settings.xml"))
+        If Not keepSettings Then File.Delete(Path.Combine(ConfigHome, "BelteZo", "Time2D", "Settings.xml"))
         ' Mono moves each later main window to a cascaded default place before its Load runs, which
         ' the program's own single window never sees; a manual start position keeps it in place.
         Main.StartPosition = FormStartPosition.Manual
