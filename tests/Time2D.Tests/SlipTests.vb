@@ -1,11 +1,5 @@
 Public Class SlipTests
 
-    Private ReadOnly Property F4 As Global.Time2D.Form4
-        Get
-            Return Global.Time2D.My.MyProject.Forms.Form4
-        End Get
-    End Property
-
     <Fact>
     Public Sub SaveAsThenOpenKeepsTheDatesAndAProjectWithoutDatesOpens()
         Ui.Run(Sub()

@@ -15,6 +15,10 @@ Public Module Ui
     ' The UI thread starts at the first Run, outside the module's initializer, which would block it.
     Private Sub Start()
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", ConfigHome)
+        ' The Pictures and Desktop folders too are the tests' own.
+        Directory.CreateDirectory(ConfigHome)
+        File.WriteAllText(Path.Combine(ConfigHome, "user-dirs.dirs"), "XDG_PICTURES_DIR=""" & Path.Combine(ConfigHome, "Pictures") & """" & vbLf & _
+                          "XDG_DESKTOP_DIR=""" & Path.Combine(ConfigHome, "Desktop") & """" & vbLf)
         Dim ready As New ManualResetEvent(False)
         Dim made As Control = Nothing
         Dim t As New Thread(Sub()
@@ -172,7 +176,7 @@ Public Module Ui
 
     ''' <summary>A picture file of the size, in the tests' folder.</summary>
     Public Function ImageFile(ByVal name As String, ByVal w As Integer, ByVal h As Integer) As String
-        Dim file As String = Path.Combine(ConfigHome, "pictures", name)
+        Dim file As String = Path.Combine(ConfigHome, "made", name)
         Directory.CreateDirectory(Path.GetDirectoryName(file))
         Using b As New Bitmap(w, h)
             Using g = Graphics.FromImage(b)
@@ -206,5 +210,62 @@ Public Module Ui
         Answer(Sub() Main.OpenToolStripMenuItem1.PerformClick(), Yes, FileAnswer(file))
         Pump(50)
     End Sub
+
+    Public ReadOnly Property F2 As Global.Time2D.Form2
+        Get
+            Return Global.Time2D.My.MyProject.Forms.Form2
+        End Get
+    End Property
+
+    Public ReadOnly Property F4 As Global.Time2D.Form4
+        Get
+            Return Global.Time2D.My.MyProject.Forms.Form4
+        End Get
+    End Property
+
+    Public ReadOnly Property Prefs As Global.Time2D.Preferences1
+        Get
+            Return Global.Time2D.My.MyProject.Forms.Preferences1
+        End Get
+    End Property
+
+    ''' <summary>Starts the main window on a settings file that holds the values given as name, value, ...</summary>
+    Public Sub FreshWith(ByVal ParamArray settings() As String)
+        Fresh()
+        Dim doc = Xml.Linq.XDocument.Load(Main.settingsxml0)
+        For i As Integer = 0 To settings.Length - 1 Step 2
+            doc.Root.Element(settings(i)).Value = settings(i + 1)
+        Next
+        doc.Save(Main.settingsxml0)
+        Fresh(keepSettings:=True)
+    End Sub
+
+    Public Function Setting(ByVal name As String) As String
+        Return Xml.Linq.XDocument.Load(Main.settingsxml0).Root.Element(name).Value
+    End Function
+
+    ''' <summary>Enter in a box of the Properties window, as the user confirms a value.</summary>
+    Public Sub Enter(ByVal box As Control, Optional ByVal text As String = Nothing)
+        If text IsNot Nothing Then box.Text = text
+        Raise(box, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+    End Sub
+
+    ''' <summary>The answer to a colour dialog: the colour, then OK.</summary>
+    Public Function ColorAnswer(ByVal c As Color) As Action(Of Form)
+        Return Sub(d)
+                   Dim owner = d.GetType().GetField("owner", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                   DirectCast(owner.GetValue(d), ColorDialog).Color = c
+                   Press(d, "OK")
+               End Sub
+    End Function
+
+    ''' <summary>The texts of the dates shown on the timeline.</summary>
+    Public Function DateLabels() As List(Of String)
+        Return Main.PictureBox2.Controls.Cast(Of Control)().Where(Function(l) l.Visible).Select(Function(l) l.Text).ToList()
+    End Function
+
+    Public Function Rgb(ByVal c As Color) As Integer
+        Return Color.FromArgb(c.R, c.G, c.B).ToArgb()
+    End Function
 
 End Module
