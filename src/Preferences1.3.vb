@@ -477,7 +477,8 @@ Partial Public Class Preferences1
         End If
 
         ' eStart is false while the colours are handed to Form1 and is restored afterwards only if
-        ' it was true. xDateColor is called only in that case.
+        ' it was true. xDateColor and TimelineReload, which need the project's date labels, are
+        ' called only in that case.
         Form1.eStart = False
 
         Form1.Color1 = ColorButton1a.BackColor
@@ -496,14 +497,13 @@ Partial Public Class Preferences1
 
             Form1.eStart = True
             Form1.xDateColor()
+            Form1.TimelineReload()
 
         End If
 
 
         Form1.PictureBox1.Refresh()
         Form1.PictureBox2.Refresh()
-
-        Form1.TimelineReload()
 
         Me.Close()
 

@@ -147,7 +147,7 @@ Public Module Ui
 
     ''' <summary>Raises a control's event as the user's action does, through its On... method.</summary>
     Public Sub Raise(ByVal c As Control, ByVal onEvent As String, ByVal e As EventArgs)
-        GetType(Control).GetMethod(onEvent, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, New Object() {e})
+        c.GetType().GetMethod(onEvent, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, New Object() {e})
     End Sub
 
     Public Sub ClickOn(ByVal c As Control, Optional ByVal button As MouseButtons = MouseButtons.Left)
@@ -268,4 +268,11 @@ Public Module Ui
         Return Color.FromArgb(c.R, c.G, c.B).ToArgb()
     End Function
 
+    ''' <summary>Brings the tab page that holds the control to the front, as the user picks it.</summary>
+    Public Sub ShowTab(ByVal c As Control)
+        Do Until TypeOf c Is TabPage
+            c = c.Parent
+        Loop
+        DirectCast(c.Parent, TabControl).SelectedTab = DirectCast(c, TabPage)
+    End Sub
 End Module

@@ -1,0 +1,67 @@
+Public Class ProjectFileTests
+
+    <Fact>
+    Public Sub SaveAsAndOpenBringTheProjectBackAndSaveWritesTheOpenedFile()
+        Ui.Run(Sub()
+                   Ui.Fresh()
+                   Ui.NewProject("m", New Date(2021, 1, 1))
+                   Ui.Main.ToolButton2.PerformClick()
+                   Ui.AddPicture(Ui.ImageFile("saved.png", 400, 200))
+                   Dim pict = Ui.Item("MyPictBox0")
+                   Ui.Raise(pict, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                   Ui.Raise(pict, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 105, 25, 0))
+                   Ui.Main.ToolButton3.PerformClick()
+                   Ui.ClickOn(Ui.Item("TextLabel0"))
+                   Ui.F4.TextBoxC1.Text = "Treaty"
+                   Ui.F4.CheckBoxI1.Checked = True
+                   Ui.Main.ToolButton4.PerformClick()
+                   DirectCast(Ui.Item("MyRichText0"), RichTextBox).SelectedText = "Notes on 1921"
+                   Ui.Main.tWidth = 150
+                   Dim file = Ui.NewFile("project.t2d")
+                   Ui.SaveAs(file)
+                   Assert.Equal("Data successfully saved to project.t2d", Ui.Main.Label0.Text)
+
+                   Ui.Main.PictureDeleteAllToolStripMenuItem.PerformClick()
+                   Ui.Main.tWidth = 120
+                   Ui.OpenProject(file)
+                   Assert.Equal("Time2D " & file, Ui.Main.Text)
+                   Assert.Equal("m", Ui.Main.PeriodBox1.Text)
+                   Assert.Equal(150, Ui.Main.tWidth)
+                   Assert.Equal(New String() {"2021/2", "2021/3"}, Ui.DateLabels())
+                   Assert.Equal(New Point(150, 70), Ui.Item("MyPictBox0").Location)
+                   Assert.True(Ui.Item("MyPictBox0").Visible)
+                   Dim label = Ui.Item("TextLabel0")
+                   Assert.Equal("Treaty", label.Text)
+                   Assert.True(label.Font.Italic)
+                   Assert.Equal("Notes on 1921", Ui.Item("MyRichText0").Text.Trim())
+
+                   ' Save writes the opened file again.
+                   Ui.ClickOn(label)
+                   Ui.F4.TextBoxC1.Text = "Peace"
+                   Ui.Main.SaveToolStripMenuItem.PerformClick()
+                   Ui.OpenProject(file)
+                   Assert.Equal("Peace", Ui.Item("TextLabel0").Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OpeningAFileThatIsNoProjectSaysSoAndEmptiesTheLists()
+        Ui.Run(Sub()
+                   Ui.Fresh()
+                   Ui.NewProject("d", New Date(2020, 1, 1))
+                   Ui.Main.ToolButton3.PerformClick()
+                   Dim file = Ui.NewFile("notes.t2d")
+                   IO.File.WriteAllText(file, "<Time2D><LView1><Day>1</Day></LView1></Time2D>")
+                   Dim told As Boolean = False
+                   Ui.Answer(Sub() Ui.Main.OpenToolStripMenuItem1.PerformClick(), Ui.Yes, Ui.FileAnswer(file), Sub(d)
+                                                                                                                  told = True
+                                                                                                                  Ui.Press(d, "OK")
+                                                                                                              End Sub)
+                   Assert.True(told)
+                   Assert.Equal(0, Ui.Main.ListView1.Items.Count)
+                   Assert.Equal(0, Ui.Main.ListView3.Items.Count)
+                   Assert.False(Ui.Main.SaveAsToolStripMenuItem.Enabled)
+               End Sub)
+    End Sub
+
+End Class
