@@ -1813,6 +1813,7 @@ Partial Class Form1
         Me.Name = "Form1"
         Me.Opacity = 0R
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Show
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "Form1"
         Me.ContextMenuStrip1.ResumeLayout(false)
         Me.Panel1.ResumeLayout(false)

@@ -92,9 +92,6 @@ Public Module Ui
         Global.Time2D.My.MyProject.Forms.Form4 = Nothing
         Global.Time2D.My.MyProject.Forms.Preferences1 = Nothing
         If Not keepSettings Then File.Delete(Path.Combine(ConfigHome, "BelteZo", "Time2D", "Settings.xml"))
-        ' Mono moves each later main window to a cascaded default place before its Load runs, which
-        ' the program's own single window never sees; a manual start position keeps it in place.
-        Main.StartPosition = FormStartPosition.Manual
         Main.Show()
         Pump(300)
     End Sub
