@@ -14,8 +14,7 @@ Public Class FieldTests
                    Assert.True(label.Visible)
                    Assert.Equal("Untitled", label.Text)
                    Assert.Equal(New Point(20, 20), label.Location)
-                   Ui.Raise(label, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
-                   Ui.Raise(label, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 15, 25, 0))
+                   Ui.Drag(label, 10, 20)
                    Assert.Equal(New Point(30, 40), label.Location)
                    Assert.Equal("40", Ui.Main.ListView3.Items(0).SubItems(3).Text)
                    Assert.Equal(New Point(10, 20), Ui.Item("TextDelPict0").Location)
@@ -102,8 +101,7 @@ Public Class FieldTests
 
                    ' In text mode a drag selects text and leaves the field in place.
                    f4.RadioButtonC1.Checked = True
-                   Ui.Raise(field, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
-                   Ui.Raise(field, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 25, 15, 0))
+                   Ui.Drag(field, 20, 10)
                    Assert.Equal(New Point(400, 50), field.Location)
 
                    Ui.Main.ToolButton4.PerformClick()

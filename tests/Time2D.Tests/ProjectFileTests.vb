@@ -8,8 +8,7 @@ Public Class ProjectFileTests
                    Ui.Main.ToolButton2.PerformClick()
                    Ui.AddPicture(Ui.ImageFile("saved.png", 400, 200))
                    Dim pict = Ui.Item("MyPictBox0")
-                   Ui.Raise(pict, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
-                   Ui.Raise(pict, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 105, 25, 0))
+                   Ui.Drag(pict, 100, 20)
                    Ui.Main.ToolButton3.PerformClick()
                    Ui.ClickOn(Ui.Item("TextLabel0"))
                    Ui.F4.TextBoxC1.Text = "Treaty"

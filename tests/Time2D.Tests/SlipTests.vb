@@ -48,8 +48,7 @@ Public Class SlipTests
                    F4.RadioButtonC2.Checked = True
                    Ui.Main.ToolButton4.PerformClick()
                    Dim field = Ui.Item("MyRichText0")
-                   Ui.Raise(field, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
-                   Ui.Raise(field, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 25, 15, 0))
+                   Ui.Drag(field, 20, 10)
                    Assert.Equal(New Point(230, 30), field.Location)
                    Assert.Equal("230", F4.XBoxD1.Text)
                    Assert.Equal("30", F4.YBoxD1.Text)

@@ -147,6 +147,12 @@ Public Module Ui
         c.GetType().GetMethod(onEvent, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, New Object() {e})
     End Sub
 
+    ''' <summary>Drags the control with the left button from (5, 5) by dx, dy, as the mouse does.</summary>
+    Public Sub Drag(ByVal c As Control, ByVal dx As Integer, ByVal dy As Integer)
+        Raise(c, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        Raise(c, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 5 + dx, 5 + dy, 0))
+    End Sub
+
     Public Sub ClickOn(ByVal c As Control, Optional ByVal button As MouseButtons = MouseButtons.Left)
         Raise(c, "OnMouseClick", New MouseEventArgs(button, 1, 5, 5, 0))
     End Sub
