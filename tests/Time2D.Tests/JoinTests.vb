@@ -43,7 +43,7 @@ Public Class JoinTests
                    Assert.Equal("", f4.IndexBoxB1.Text)
                    Assert.Equal("", f4.WBoxB1.Text)
                    Assert.False(f4.TabPage1.Enabled)
-                   Ui.Pump(200)
+                   Ui.PumpUntil(Function() Not Ui.Main.PictureBring2FrontToolStripMenuItem.Enabled)
                    Assert.False(Ui.Main.PictureBring2FrontToolStripMenuItem.Enabled)
                End Sub)
     End Sub
@@ -85,8 +85,7 @@ Public Class JoinTests
                    Assert.NotEqual(0, Ui.Main.PictureBox1.Controls.GetChildIndex(first))
                    Ui.ClickOn(first, MouseButtons.Right)
                    Assert.Same(Ui.Main.ContextMenuStrip2, first.ContextMenuStrip)
-                   Ui.Pump(200)
-                   first.ContextMenuStrip.Items("cPictureBring2FrontToolStripMenuItem").PerformClick()
+                   Ui.Choose(first.ContextMenuStrip.Items("cPictureBring2FrontToolStripMenuItem"))
                    Assert.Equal(0, Ui.Main.PictureBox1.Controls.GetChildIndex(first))
                End Sub)
     End Sub

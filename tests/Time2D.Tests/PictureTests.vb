@@ -53,8 +53,7 @@ Public Class PictureTests
                    Ui.F2.TabControl1.SelectedIndex = 1
                    Ui.F2.FolderBox2.Text = folder
                    Ui.F2.RadioButton2c.Checked = True
-                   Ui.Pump(300)
-                   Ui.F2.ReloadButton2.PerformClick()
+                   Ui.Push(Ui.F2.ReloadButton2)
                    Assert.Equal("2", Ui.F2.NumBox2.Text)
                    Ui.F2.CheckBoxR2.Checked = True
                    Ui.F2.ReloadButton2.PerformClick()
@@ -65,8 +64,7 @@ Public Class PictureTests
                    File.Copy(Path.Combine(folder, "d.bmp"), Path.Combine(Ui.ConfigHome, "Pictures", "e.bmp"), True)
                    Ui.F2.TabControl1.SelectedIndex = 0
                    Ui.F2.RadioButton1a.Checked = True
-                   Ui.Pump(300)
-                   Ui.F2.ReloadButton1.PerformClick()
+                   Ui.Push(Ui.F2.ReloadButton1)
                    Assert.Equal("1", Ui.F2.NumBox1.Text)
 
                    Ui.F2.TabControl1.SelectedIndex = 1
@@ -110,8 +108,7 @@ Public Class PictureTests
                    Assert.Equal(New Point(60, 50), Ui.Item("MyDelPict0").Location)
 
                    Ui.ClickOn(first)
-                   Ui.Pump(200)
-                   Ui.Main.PictureBring2FrontToolStripMenuItem.PerformClick()
+                   Ui.Choose(Ui.Main.PictureBring2FrontToolStripMenuItem)
                    Assert.Equal(0, Ui.Main.PictureBox1.Controls.GetChildIndex(first))
                    Ui.ClickOn(Ui.Item("MyPictBox1"))
                    Ui.F4.BringButtonB1.PerformClick()

@@ -66,8 +66,7 @@ Public Class PreferencesTests
                    Dim field = DirectCast(Ui.Item("MyRichText0"), RichTextBox)
                    Ui.Main.ActiveControl = field
                    field.SelectedText = "Siege"
-                   Ui.Pump(300)
-                   Ui.Main.SelectAllToolStripMenuItem.PerformClick()
+                   Ui.Choose(Ui.Main.SelectAllToolStripMenuItem)
                    Assert.Equal(5, field.SelectionLength)
                    Ui.Main.CutToolStripMenuItem.PerformClick()
                    Assert.Equal("", field.Text)
@@ -80,8 +79,7 @@ Public Class PreferencesTests
                    Dim f4 = Ui.F4
                    f4.XBoxD1.Text = "345"
                    f4.ActiveControl = f4.XBoxD1
-                   Ui.Pump(300)
-                   f4.SelectAllToolStripMenuItem.PerformClick()
+                   Ui.Choose(f4.SelectAllToolStripMenuItem)
                    f4.CopyToolStripMenuItem.PerformClick()
                    f4.ActiveControl = f4.YBoxD1
                    f4.YBoxD1.SelectAll()
@@ -94,12 +92,10 @@ Public Class PreferencesTests
                    Ui.ShowTab(p.SeparatorBoxC1)
                    p.SeparatorBoxC1.Text = "/"
                    p.ActiveControl = p.SeparatorBoxC1
-                   Ui.Pump(300)
-                   p.SelectAllToolStripMenuItem.PerformClick()
+                   Ui.Choose(p.SelectAllToolStripMenuItem)
                    p.CutToolStripMenuItem.PerformClick()
                    Assert.Equal("", p.SeparatorBoxC1.Text)
-                   Ui.Pump(300)
-                   p.UndoToolStripMenuItem.PerformClick()
+                   Ui.Choose(p.UndoToolStripMenuItem)
                    Assert.Equal("/", p.SeparatorBoxC1.Text)
                    p.OKButton1.PerformClick()
                End Sub)

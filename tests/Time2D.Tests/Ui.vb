@@ -133,6 +133,27 @@ Public Module Ui
         FindAll(Of Button)(f).First(Function(b) b.Text.Replace("&", "") = text).PerformClick()
     End Sub
 
+    ''' <summary>Lets the UI thread run until ready (the program's timers turn items on and off), five seconds at most.</summary>
+    Public Sub PumpUntil(ByVal ready As Func(Of Boolean))
+        Dim until As Date = Date.Now.AddSeconds(5)
+        Do Until ready() OrElse Date.Now > until
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop
+    End Sub
+
+    ''' <summary>Clicks a menu item once the program's timer has turned it on.</summary>
+    Public Sub Choose(ByVal item As ToolStripItem)
+        PumpUntil(Function() item.Enabled)
+        item.PerformClick()
+    End Sub
+
+    ''' <summary>Clicks a button once the program's timer has turned it on.</summary>
+    Public Sub Push(ByVal b As Button)
+        PumpUntil(Function() b.Enabled)
+        b.PerformClick()
+    End Sub
+
     Public Function FindAll(Of T As Control)(ByVal c As Control) As List(Of T)
         Dim found As New List(Of T)
         For Each k As Control In c.Controls
@@ -172,8 +193,7 @@ Public Module Ui
             Case "y" : f3.RadioButton1c.Checked = True
         End Select
         f3.MonthCalendar1.SetDate(start)
-        Pump(300)
-        f3.OkayButton1.PerformClick()
+        Push(f3.OkayButton1)
         Pump(100)
     End Sub
 
