@@ -103,17 +103,24 @@ Partial Public Class Form1
     End Sub
 
     Private Sub QuitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        FadeOut()
+        ' End after the fade stops the program at once, and no FormClosing handlers run.
+        End
+    End Sub
+
+    ''' <summary>
+    ''' Stops the fade-in and fades the window out, as File > Exit and closing the window do.
+    ''' </summary>
+    Private Sub FadeOut()
         TimerO.Enabled = False
         ' Opacity goes from 1.00 to 0.00 in 101 steps. Refresh repaints each step because this
         ' loop holds the UI thread, and Sleep(0) only yields the rest of the time slice, so the
-        ' fade speed depends on the machine. End after the loop stops the program at once, and no
-        ' FormClosing handlers run.
+        ' fade speed depends on the machine.
         For I As Integer = 100 To 0 Step -1
             Me.Opacity = I / 100
             Me.Refresh()
             System.Threading.Thread.Sleep(0)
         Next
-        End
     End Sub
 
     Private Sub MyAppsWebsiteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyAppsWebsiteToolStripMenuItem.Click
