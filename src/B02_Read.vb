@@ -25,6 +25,8 @@ Module B02_Read
             set010 = xmldoc.SelectSingleNode("Data/Set10").InnerText
             set011 = xmldoc.SelectSingleNode("Data/Set11").InnerText
             set012 = xmldoc.SelectSingleNode("Data/Set12").InnerText
+            ' Preferences store an empty separator as "0", which stands for "/".
+            If set012 = "0" Then set012 = "/"
             set013 = xmldoc.SelectSingleNode("Data/Set13").InnerText
             set014 = xmldoc.SelectSingleNode("Data/Set14").InnerText
             set015 = xmldoc.SelectSingleNode("Data/Set15").InnerText

@@ -88,6 +88,8 @@ Partial Public Class Form1
                         For i = 0 To ListView2.Items.Count - 1
 
                             ffile1 = ListView2.Items(i).SubItems(6).Text
+                            ' A deleted picture leaves a blank row, which has no image.
+                            If ffile1 = "" Then Continue For
                             fwidth = ListView2.Items(i).SubItems(0).Text
                             fheight = ListView2.Items(i).SubItems(1).Text
 

@@ -48,6 +48,8 @@ Partial Public Class Form1
             For i = 0 To bNum - 1
                 Me.PictureBox1.Controls.Clear()
             Next
+            ' The status line goes back on the work area.
+            Me.PictureBox1.Controls.Add(Me.Label0)
 
             'clear picturebox2 controls
             Dim y As Integer
@@ -307,13 +309,13 @@ Partial Public Class Form1
 
         'Decide whether to stretch the pictureboxes in the non-visible part
         bTest2 = Me.Width - 16
-        ' The label's x position decides the width. With tWidth 100 and I = 12 that is 1230, so
+        ' The width takes in the newest label. With tWidth 100 and I = 12 that is 1330, so
         ' both boxes grow past the form's inner width (Width - 16) and can scroll while staying
         ' aligned.
-        If (30 + (I * tWidth)) > bTest2 Then
-            Me.PictureBox1.Width = 30 + (I * tWidth)
-            Me.PictureBox2.Width = 30 + (I * tWidth)
-            cWidth = 30 + (I * tWidth)
+        If (30 + ((I + 1) * tWidth)) > bTest2 Then
+            Me.PictureBox1.Width = 30 + ((I + 1) * tWidth)
+            Me.PictureBox2.Width = 30 + ((I + 1) * tWidth)
+            cWidth = 30 + ((I + 1) * tWidth)
         Else 'form's length
             cWidth = Me.Width - 16
         End If
@@ -365,7 +367,7 @@ Partial Public Class Form1
             MyLabel(C).Visible = False
 
             'Decide whether to shrink the pictureboxes and timeline
-            bTest1 = C - 1
+            bTest1 = C
             Dim bTest2 As Integer = Me.Width - 16
             If (30 + (bTest1 * tWidth)) > bTest2 Then 'shrink if possible
                 Me.PictureBox1.Width = 30 + (bTest1 * tWidth)
@@ -374,6 +376,7 @@ Partial Public Class Form1
                 Me.PictureBox1.Width = Me.Width - 16
                 Me.PictureBox2.Width = Me.Width - 16
             End If
+            cWidth = Me.PictureBox1.Width
         End If
 
     End Sub
@@ -408,6 +411,7 @@ Partial Public Class Form1
             'Resize picturebox to normal size
             Me.PictureBox1.Width = Me.Width - 16
             Me.PictureBox2.Width = Me.Width - 16
+            cWidth = Me.Width - 16
 
         Catch ex As Exception
             MsgBox("An error has occured.")

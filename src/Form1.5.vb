@@ -458,10 +458,11 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' This moves the box only. ListView2 and the delete button are not updated.
+    ''' This moves the box and its delete button. ListView2 is not updated.
     ''' </summary>
     Public Sub xMyPictBox_MouseMove(ByVal i As Integer, ByVal xPos As Integer, ByVal yPos As Integer)
         MyPictBox(i).Location = New Point(xPos, yPos)
+        dVisible1(i, xPos, yPos)
     End Sub
 
 

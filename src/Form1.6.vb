@@ -104,8 +104,8 @@ Partial Public Class Form1
             ' The repaint drops the deleted picture's marker line.
             PictureBox1.Refresh()
             If Form4Box1.Text = "1" Then
-
-                Form4.IndexBoxB1.Text = ""
+                Tab0Null()
+                Tab0Disabled()
             End If
         Catch ex As Exception
 
@@ -115,6 +115,10 @@ Partial Public Class Form1
     Private Sub PropertiesOpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PropertiesOpenToolStripMenuItem.Click
         If Form4Box1.Text <> "1" Then
             Form4.Show()
+            ' Only a clicked item's page becomes editable.
+            Tab0Disabled()
+            Tab1Disabled()
+            Tab2Disabled()
             ' Non-numeric saved positions make CInt throw, and this handler has no Try.
             If Form4LBox1.Text = "" Or Form4TBox1.Text = "" Then
                 If Form2Box1.Text <> "1" Or mMediaLeft Then

@@ -10,6 +10,7 @@ Partial Public Class Form1
             ' and the rest converted to Integer. For example, "TextLabel12" gives 12. A name that
             ' does not convert throws, and the handler silently does nothing.
             Dim c As Integer = Replace(DirectCast(sender, Label).Name, "TextLabel", "") 'MAKE NO SPACE AFTER COMMA!
+            MyDelButton2(c).Location = New Point((TextLabel(c).Location.X) - 20, (TextLabel(c).Location.Y) - 20)
             MyDelButton2(c).Visible = True
             MyDelButton2(c).BringToFront()
             Me.Cursor = Cursors.Hand
@@ -131,7 +132,8 @@ Partial Public Class Form1
                 ListView3.Items(c).SubItems(i2).Text = ""
             Next
             If Form4Box1.Text = "1" Then
-                Form4.IndexBoxC1.Text = ""
+                Tab1Null()
+                Tab1Disabled()
             End If
         Catch ex As Exception
         End Try
@@ -228,13 +230,13 @@ Partial Public Class Form1
         MyRText(i).Width = w
         MyRText(i).Height = h
         MyRText(i).Location = New Point(x, y)
+        MyRText(i).Visible = True
         ' "0" is the stored marker for an empty box.
         If s = "0" Then
             MyRText(i).Rtf = ""
         Else
             MyRText(i).Rtf = s
         End If
-        MyRText(i).Visible = True
     End Sub
     Private Sub MyRText_MouseClick(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
@@ -274,6 +276,7 @@ Partial Public Class Form1
             Else
                 MyRText(c).Rtf = str
             End If
+            MyRText(c).Select(MyRText(c).TextLength, 0)
             Form4.IndexBoxD1.Text = c
             Tab2Enabled()
         Catch ex As Exception
@@ -346,6 +349,7 @@ Partial Public Class Form1
                 ' Stored as "R,G,B". For example, orange gives "255,128,0".
                 Form4.RGBBoxC5.Text = col.R.ToString() + "," + col.G.ToString + "," + col.B.ToString
                 Form4.ColorButton5a.BackColor = col
+                Form4.ColorButton5b.BackColor = col
                 ' SelectionFont is Nothing when the selection spans several fonts. The exception
                 ' is then swallowed, and the font and style controls below keep their previous
                 ' values.

@@ -158,6 +158,10 @@ Partial Public Class Form1
                 Label0.Text = "Data successfully saved to " & xGetFName1(File1)
                 Label0.Visible = True
                 OpenT1.Enabled = True
+                ' From now on Save writes this file.
+                FileO = File1
+                SaveToolStripMenuItem.Enabled = True
+                Me.Text = AppTitle & " " & FileO
             Catch ex As Exception
                 MsgBox("An error occured while " & AppTitle & " was writing data to a file.")
                 SaveToolStripMenuItem.Enabled = False

@@ -69,6 +69,8 @@ Partial Public Class Form1
             For iTemp = 0 To bNum - 1
                 PictureBox1.Controls.Clear()
             Next
+            ' The status line goes back on the work area.
+            PictureBox1.Controls.Add(Label0)
 
             For iTemp = 0 To tNum - 1
                 PictureBox2.Controls.Clear()
@@ -425,21 +427,21 @@ Partial Public Class Form1
                         Case "y"
                             MyLabel(x).Text = ListView1.Items(x).SubItems(2).Text
                     End Select
+                    MyLabel(x).ForeColor = Color6
                     MyLabel(x).Visible = True
                 Next
 
-                ' The needed width is 30 plus one tWidth step per date after the first. For
-                ' example, 11 dates with tWidth 50 gives 30 + 10 * 50 = 530. With no dates this
-                ' becomes 30 - tWidth.
-                Dim tMax As Integer = 30 + (ListView1.Items.Count - 1) * tWidth
+                ' The needed width is 30 plus one tWidth step per date, so the newest date shows.
+                ' For example, 11 dates with tWidth 50 gives 30 + 11 * 50 = 580.
+                Dim tMax As Integer = 30 + ListView1.Items.Count * tWidth
                 Dim diff As Integer = Me.Width - 16
 
                 ' The boxes are widened only when the needed width exceeds the form width minus
                 ' 16. Otherwise they keep their current width, and cWidth follows the form.
                 If tMax > diff Then
-                    PictureBox1.Width = 30 + (ListView1.Items.Count - 1) * tWidth
-                    PictureBox2.Width = 30 + (ListView1.Items.Count - 1) * tWidth
-                    cWidth = 30 + (ListView1.Items.Count - 1) * tWidth
+                    PictureBox1.Width = tMax
+                    PictureBox2.Width = tMax
+                    cWidth = tMax
                 Else
                     cWidth = Me.Width - 16
                 End If
@@ -532,10 +534,12 @@ Partial Public Class Form1
                 SaveAsToolStripMenuItem.Enabled = True
                 ExportToolStripMenuItem.Enabled = True
 
+                TimelineToolStripMenuItem.Enabled = True
                 TimelineAddDateToolStripMenuItem.Enabled = True
                 TimelineDeleteDateToolStripMenuItem.Enabled = True
                 TimelineDelAllDateToolStripMenuItem.Enabled = True
 
+                PictureToolStripMenuItem.Enabled = True
                 PictureOpenToolStripMenuItem.Enabled = True
                 PictureBring2FrontToolStripMenuItem.Enabled = True
                 PictureDeleteAllToolStripMenuItem.Enabled = True

@@ -178,7 +178,6 @@ Public Class Form2
                 ' back from SubItems(0).
                 ListView1.Items.Add(oneFilePaths(i), i)
                 original.Dispose()
-                thumbnail.Dispose()
             Next i
 
         ElseIf RadioButton1b.Checked = True Then
@@ -197,7 +196,6 @@ Public Class Form2
                 ImageList1.Images.Add(thumbnail)
                 ListView1.Items.Add(oneFilePaths(i), i)
                 original.Dispose()
-                thumbnail.Dispose()
             Next i
 
         ElseIf RadioButton1c.Checked = True Then
@@ -216,7 +214,6 @@ Public Class Form2
                 ImageList1.Images.Add(thumbnail)
                 ListView1.Items.Add(oneFilePaths(i), i)
                 original.Dispose()
-                thumbnail.Dispose()
             Next i
 
         ElseIf RadioButton1d.Checked = True Then
@@ -235,7 +232,6 @@ Public Class Form2
                 ImageList1.Images.Add(thumbnail)
                 ListView1.Items.Add(oneFilePaths(i), i)
                 original.Dispose()
-                thumbnail.Dispose()
             Next i
 
         End If
@@ -304,7 +300,6 @@ Public Class Form2
                 ImageList2.Images.Add(thumbnail)
                 ListView2.Items.Add(oneFilePaths(i), i)
                 original.Dispose()
-                thumbnail.Dispose()
             Next i
 
         ElseIf RadioButton2b.Checked = True Then
@@ -323,7 +318,6 @@ Public Class Form2
                 ImageList2.Images.Add(thumbnail)
                 ListView2.Items.Add(oneFilePaths(i), i)
                 original.Dispose()
-                thumbnail.Dispose()
             Next i
 
         ElseIf RadioButton2c.Checked = True Then
@@ -342,7 +336,6 @@ Public Class Form2
                 ImageList2.Images.Add(thumbnail)
                 ListView2.Items.Add(oneFilePaths(i), i)
                 original.Dispose()
-                thumbnail.Dispose()
             Next i
 
         ElseIf RadioButton2d.Checked = True Then
@@ -360,7 +353,6 @@ Public Class Form2
                 ImageList2.Images.Add(thumbnail)
                 ListView2.Items.Add(oneFilePaths(i), i)
                 original.Dispose()
-                thumbnail.Dispose()
             Next i
 
         End If

@@ -450,6 +450,11 @@ Partial Public Class Form4
         ColorButton3a.BackColor = DefaultTransparentColor
         ColorButton3b.BackColor = DefaultTransparentColor
         RGBBoxC3.Text = "255,255,255"
+
+        Dim Index As Integer
+        Index = IndexBoxB1.Text
+        Form1.ListView2.Items(Index).SubItems(12).Text = RGBBoxC3.Text
+        Form1.PictureBox1.Refresh()
     End Sub
 
     Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged

@@ -357,7 +357,7 @@ Partial Public Class Preferences1
 
             Dim xn11 As XmlNode = xmlDoc.SelectSingleNode("Data/Set12")
 
-            ' An empty separator is stored as "0", which the load turns back into "/".
+            ' An empty separator is stored as "0", which ReadSettings and the load turn back into "/".
             If SeparatorBoxC1.Text = "" Then
                 xn11.InnerText = "0"
             Else

@@ -144,4 +144,71 @@ Public Class FieldTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub PropertiesOpenedFromTheMenuOrShowingADeletedItemLeaveNoPageToEdit()
+        Ui.Run(Sub()
+                   Ui.Fresh()
+                   Ui.NewProject("d", New Date(2020, 1, 1))
+                   Ui.Main.PropertiesOpenToolStripMenuItem.PerformClick()
+                   Dim f4 = Ui.F4
+                   Assert.False(f4.TabPage1.Enabled Or f4.TabPage2.Enabled Or f4.TabPage3.Enabled)
+                   f4.BringButtonB1.PerformClick()
+
+                   ' The shown item's delete button leaves its page empty and off.
+                   Dim delete = Sub(item As String, button As String, page As TabPage, box As TextBox, bring As Button)
+                                    Ui.ClickOn(Ui.Item(item))
+                                    Ui.ClickOn(Ui.Item(button))
+                                    Assert.False(page.Enabled)
+                                    Assert.Equal("", box.Text)
+                                    bring.PerformClick()
+                                End Sub
+                   Ui.AddPicture(Ui.ImageFile("gone.png", 40, 30))
+                   delete("MyPictBox0", "MyDelPict0", f4.TabPage1, f4.WBoxB1, f4.BringButtonB1)
+                   Ui.Main.ToolButton3.PerformClick()
+                   delete("TextLabel0", "TextDelPict0", f4.TabPage2, f4.TextBoxC1, f4.BringButtonC1)
+                   Ui.Main.ToolButton4.PerformClick()
+                   delete("MyRichText0", "RTextDelPict0", f4.TabPage3, f4.WBoxD1, f4.BringButtonD1)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DeleteButtonsShowAtTheCornerOfItemsPlacedFromProperties()
+        Ui.Run(Sub()
+                   Ui.Fresh()
+                   Ui.NewProject("d", New Date(2020, 1, 1))
+                   Ui.Main.ToolButton3.PerformClick()
+                   Dim label = Ui.Item("TextLabel0")
+                   Ui.ClickOn(label)
+                   Ui.F4.XBoxC1.Text = "40"
+                   Ui.Enter(Ui.F4.YBoxC1, "60")
+                   Ui.Raise(label, "OnMouseEnter", EventArgs.Empty)
+                   Assert.Equal(New Point(20, 40), Ui.Item("TextDelPict0").Location)
+
+                   Ui.AddPicture(Ui.ImageFile("placed.png", 40, 30))
+                   Ui.ClickOn(Ui.Item("MyPictBox0"))
+                   Ui.F4.XBoxB1.Text = "300"
+                   Ui.Enter(Ui.F4.YBoxB1, "120")
+                   Assert.Equal(New Point(280, 100), Ui.Item("MyDelPict0").Location)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub StylingASelectionKeepsItsOwnColour()
+        Ui.Run(Sub()
+                   Ui.Fresh()
+                   Ui.NewProject("d", New Date(2020, 1, 1))
+                   Ui.Main.ToolButton4.PerformClick()
+                   Dim field = DirectCast(Ui.Item("MyRichText0"), RichTextBox)
+                   field.SelectedText = "Red Black"
+                   Ui.ClickOn(field)
+                   field.Select(0, 3)
+                   Ui.Answer(Sub() Ui.F4.ColorButton5a.PerformClick(), Ui.ColorAnswer(Color.FromArgb(255, 0, 0)))
+                   field.Select(4, 5)
+                   Ui.F4.CheckBoxB5.Checked = True
+                   field.Select(4, 5)
+                   Assert.True(field.SelectionFont.Bold)
+                   Assert.Equal(Color.Black.ToArgb(), field.SelectionColor.ToArgb())
+               End Sub)
+    End Sub
+
 End Class

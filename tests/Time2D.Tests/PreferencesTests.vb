@@ -135,4 +135,24 @@ Public Class PreferencesTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub TextGoesIntoARichTextFieldThatWasJustClicked()
+        Ui.Run(Sub()
+                   Ui.Fresh()
+                   Ui.NewProject("d", New Date(2020, 1, 1))
+                   Ui.Main.ToolButton4.PerformClick()
+                   Dim field = DirectCast(Ui.Item("MyRichText0"), RichTextBox)
+                   ' A click, its events in the order that Mono raises them.
+                   Dim e As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
+                   Ui.Raise(field, "OnMouseDown", e)
+                   Ui.ClickOn(field)
+                   Ui.Raise(field, "OnMouseUp", e)
+                   ' Edit > Paste puts another program's text in as the selected text; the tests' own
+                   ' clipboard reaches Mono's RichTextBox only as RTF, which takes another way in.
+                   Ui.Main.ActiveControl = field
+                   field.SelectedText = "Wall"
+                   Assert.Equal("Wall", field.Text.Trim())
+               End Sub)
+    End Sub
+
 End Class

@@ -63,4 +63,47 @@ Public Class ProjectFileTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub OpenOverARunningProjectShowsItWithItsMenusDatesStatusLineAndFormattedText()
+        Ui.Run(Sub()
+                   Ui.FreshWith("Set20", "200,10,20")
+                   Ui.NewProject("d", New Date(2020, 1, 1))
+                   Ui.Main.ToolButton4.PerformClick()
+                   Dim field = DirectCast(Ui.Item("MyRichText0"), RichTextBox)
+                   field.SelectionFont = New Font(field.Font, FontStyle.Bold)
+                   field.SelectedText = "Siege"
+                   Dim file = Ui.NewFile("over.t2d")
+                   Ui.SaveAs(file)
+                   Ui.OpenProject(file)
+                   Ui.Pump(300)
+                   Assert.True(Ui.Main.Visible)
+                   field = DirectCast(Ui.Item("MyRichText0"), RichTextBox)
+                   field.Select(1, 0)
+                   Assert.True(field.SelectionFont.Bold)
+                   Assert.True(Ui.Main.TimelineToolStripMenuItem.Enabled)
+                   Assert.True(Ui.Main.PictureToolStripMenuItem.Enabled)
+                   Dim firstDate = Ui.Main.PictureBox2.Controls.Cast(Of Control)().First(Function(l) l.Visible)
+                   Assert.Equal(Color.FromArgb(200, 10, 20).ToArgb(), firstDate.ForeColor.ToArgb())
+                   Assert.Same(Ui.Main.PictureBox1, Ui.Main.Label0.Parent)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SaveAfterSaveAsWritesThatFileAndASecondProjectShowsItsStatusLine()
+        Ui.Run(Sub()
+                   Ui.Fresh()
+                   Ui.NewProject("d", New Date(2020, 1, 1))
+                   Ui.Answer(Sub() Ui.NewProject("y", New Date(1999, 1, 1)), Ui.Yes)
+                   Ui.Main.ToolButton3.PerformClick()
+                   Dim file = Ui.NewFile("later.t2d")
+                   Ui.SaveAs(file)
+                   Assert.Same(Ui.Main.PictureBox1, Ui.Main.Label0.Parent)
+                   Assert.Equal("Time2D " & file, Ui.Main.Text)
+                   Ui.Main.ToolButton3.PerformClick()
+                   Ui.Choose(Ui.Main.SaveToolStripMenuItem)
+                   Ui.OpenProject(file)
+                   Assert.Equal(2, Ui.Main.ListView3.Items.Count)
+               End Sub)
+    End Sub
+
 End Class

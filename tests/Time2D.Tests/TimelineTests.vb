@@ -27,8 +27,8 @@ Public Class TimelineTests
                    For i As Integer = 1 To 5
                        Ui.Main.ToolButton2.PerformClick()
                    Next
-                   Assert.Equal(30 + 7 * 120, Ui.Main.PictureBox1.Width)
-                   Assert.Equal(30 + 7 * 120, Ui.Main.PictureBox2.Width)
+                   Assert.Equal(30 + 8 * 120, Ui.Main.PictureBox1.Width)
+                   Assert.Equal(30 + 8 * 120, Ui.Main.PictureBox2.Width)
                End Sub)
     End Sub
 
@@ -92,13 +92,66 @@ Public Class TimelineTests
                    Ui.Answer(Sub() Ui.Main.TimelineDeleteDateToolStripMenuItem.PerformClick(), Ui.Yes)
                    Assert.Equal(8, Ui.DateLabels().Count)
                    Assert.Equal("2008", Ui.DateLabels().Last())
-                   Assert.Equal(30 + 7 * 120, Ui.Main.PictureBox1.Width)
+                   Assert.Equal(30 + 8 * 120, Ui.Main.PictureBox1.Width)
 
                    Global.Time2D.B02_Read.set007 = "1"
                    Ui.Main.TimelineDelAllDateToolStripMenuItem.PerformClick()
                    Assert.Empty(Ui.DateLabels())
                    Assert.Equal(0, Ui.Main.ListView1.Items.Count)
                    Assert.Equal(Ui.Main.Width - 16, Ui.Main.PictureBox1.Width)
+               End Sub)
+    End Sub
+
+    Private Shared Function NewestDate() As Control
+        Return Ui.Main.PictureBox2.Controls.Cast(Of Control)().Last(Function(l) l.Visible)
+    End Function
+
+    <Fact>
+    Public Sub TheNewestDateLiesInsideTheWorkArea()
+        Ui.Run(Sub()
+                   Ui.Fresh()
+                   Ui.NewProject("d", New Date(2020, 1, 1))
+                   For i As Integer = 1 To 8
+                       Ui.Main.ToolButton2.PerformClick()
+                   Next
+                   Assert.InRange(NewestDate().Right, 0, Ui.Main.PictureBox1.Width)
+                   Ui.Answer(Sub() Ui.Main.TimelineDeleteDateToolStripMenuItem.PerformClick(), Ui.Yes)
+                   Assert.InRange(NewestDate().Right, 0, Ui.Main.PictureBox1.Width)
+                   Dim file = Ui.NewFile("long.t2d")
+                   Ui.SaveAs(file)
+                   Ui.OpenProject(file)
+                   Assert.InRange(NewestDate().Right, 0, Ui.Main.PictureBox1.Width)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AResizeAfterDeletingDatesKeepsTheWorkAreaTheyLeave()
+        Ui.Run(Sub()
+                   Ui.Fresh()
+                   Ui.NewProject("d", New Date(2020, 1, 1))
+                   For i As Integer = 1 To 8
+                       Ui.Main.ToolButton2.PerformClick()
+                   Next
+                   Ui.Answer(Sub() Ui.Main.TimelineDeleteDateToolStripMenuItem.PerformClick(), Ui.Yes)
+                   Dim left = Ui.Main.PictureBox1.Width
+                   Ui.Main.Width += 20
+                   Assert.Equal(left, Ui.Main.PictureBox1.Width)
+                   Ui.Answer(Sub() Ui.Main.TimelineDelAllDateToolStripMenuItem.PerformClick(), Ui.Yes)
+                   Ui.Main.Width += 20
+                   Assert.Equal(Ui.Main.Width - 16, Ui.Main.PictureBox1.Width)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AnEmptySeparatorInPreferencesGivesSlashes()
+        Ui.Run(Sub()
+                   Ui.Fresh()
+                   Ui.NewProject("d", New Date(2021, 3, 6))
+                   Ui.Main.ToolButton1.PerformClick()
+                   Ui.Prefs.SeparatorBoxC1.Text = ""
+                   Ui.Prefs.OKButton1.PerformClick()
+                   Ui.Main.ToolButton2.PerformClick()
+                   Assert.Equal("2021/3/8", Ui.DateLabels().Last())
                End Sub)
     End Sub
 

@@ -11,6 +11,9 @@ Public Module Ui
 
     Public ReadOnly ConfigHome As String = Path.Combine(Path.GetTempPath(), "time2d-tests-" & Guid.NewGuid().ToString("N"))
     Private Marshal As Control
+    ' An exception that no Try of the program catches while the UI thread handles its messages
+    ' ends the program; the test that was running fails with it.
+    Private Unhandled As Exception
 
     ' The UI thread starts at the first Run, outside the module's initializer, which would block it.
     Private Sub Start()
@@ -24,6 +27,7 @@ Public Module Ui
         Dim t As New Thread(Sub()
                                 made = New Control()
                                 made.CreateControl()
+                                AddHandler Application.ThreadException, Sub(sender, e) Unhandled = e.Exception
                                 ready.Set()
                                 Application.Run()
                             End Sub)
@@ -59,6 +63,11 @@ Public Module Ui
             done.AsyncWaitHandle.WaitOne()
         End If
         If err IsNot Nothing Then err.Throw()
+        If Unhandled IsNot Nothing Then
+            Dim ex As Exception = Unhandled
+            Unhandled = Nothing
+            Throw New Exception("The program would end: " & ex.Message, ex)
+        End If
         If left <> "" Then Throw New TimeoutException("A dialog was left open: " & left)
     End Sub
 
