@@ -55,6 +55,8 @@ Public Class PictureTests
                    Ui.F2.RadioButton2c.Checked = True
                    Ui.Push(Ui.F2.ReloadButton2)
                    Assert.Equal("2", Ui.F2.NumBox2.Text)
+                   Ui.F2.ListView2.Refresh()
+                   Ui.Pump(300)
                    Ui.F2.CheckBoxR2.Checked = True
                    Ui.F2.ReloadButton2.PerformClick()
                    Assert.Equal("3", Ui.F2.NumBox2.Text)
@@ -165,40 +167,10 @@ Public Class PictureTests
                    Assert.Equal("5", Ui.Main.ListView2.Items(0).SubItems(11).Text)
                    Ui.Answer(Sub() f4.ColorButton3a.PerformClick(), Ui.ColorAnswer(Color.FromArgb(9, 8, 7)))
                    Assert.Equal("9,8,7", Ui.Main.ListView2.Items(0).SubItems(12).Text)
+                   f4.DefaultButtonB3.PerformClick()
+                   Assert.Equal("255,255,255", Ui.Main.ListView2.Items(0).SubItems(12).Text)
                    f4.TextBoxB1.Text = "Harbour in 1900"
                    Assert.Equal("Harbour in 1900", Ui.Main.ListView2.Items(0).SubItems(15).Text)
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub ReloadingTheMediaBrowserListsThePicturesAndTheListPaints()
-        Ui.Run(Sub()
-                   Ui.Fresh()
-                   Ui.NewProject("d", New Date(2020, 1, 1))
-                   Dim folder = Path.Combine(Ui.ConfigHome, "thumbs")
-                   Directory.CreateDirectory(folder)
-                   File.Copy(Ui.ImageFile("t.png", 60, 40), Path.Combine(folder, "t.png"), True)
-                   Ui.Main.MediaOpenToolStripMenuItem.PerformClick()
-                   Ui.F2.TabControl1.SelectedIndex = 1
-                   Ui.F2.FolderBox2.Text = folder
-                   Ui.F2.RadioButton2c.Checked = True
-                   Ui.Push(Ui.F2.ReloadButton2)
-                   Assert.Equal("1", Ui.F2.NumBox2.Text)
-                   Ui.F2.ListView2.Refresh()
-                   Ui.Pump(300)
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub TheLineColoursDefaultButtonAppliesWhite()
-        Ui.Run(Sub()
-                   Ui.Fresh()
-                   Ui.NewProject("d", New Date(2020, 1, 1))
-                   Ui.AddPicture(Ui.ImageFile("line.png", 40, 30))
-                   Ui.ClickOn(Ui.Item("MyPictBox0"))
-                   Ui.Answer(Sub() Ui.F4.ColorButton3a.PerformClick(), Ui.ColorAnswer(Color.FromArgb(9, 8, 7)))
-                   Ui.F4.DefaultButtonB3.PerformClick()
-                   Assert.Equal("255,255,255", Ui.Main.ListView2.Items(0).SubItems(12).Text)
                End Sub)
     End Sub
 

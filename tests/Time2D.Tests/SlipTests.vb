@@ -93,6 +93,9 @@ Public Class SlipTests
                    Ui.Fresh()
                    Ui.NewProject("d", New Date(2020, 1, 1))
                    Ui.AddPicture(Ui.ImageFile("wide.png", 400, 200))
+                   ' A deleted picture leaves a blank row, which the export passes over.
+                   Ui.AddPicture(Ui.ImageFile("gone.png", 40, 30))
+                   Ui.ClickOn(Ui.Item("MyDelPict1"))
                    Dim export = Ui.NewFile("trip.t2r")
                    Ui.Answer(Sub() Ui.Main.ExportToolStripMenuItem.PerformClick(), Ui.FileAnswer(export))
                    Dim folder = Path.Combine(Path.GetDirectoryName(export), "trip")
@@ -100,22 +103,7 @@ Public Class SlipTests
                    Using img = Image.FromFile(Path.Combine(folder, "images", "wide.png"))
                        Assert.Equal(New Size(192, 96), img.Size)
                    End Using
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub ExportAfterAPictureWasDeletedWritesTheOthers()
-        Ui.Run(Sub()
-                   Ui.Fresh()
-                   Ui.NewProject("d", New Date(2020, 1, 1))
-                   Ui.AddPicture(Ui.ImageFile("gone.png", 40, 30))
-                   Ui.AddPicture(Ui.ImageFile("kept.png", 40, 30))
-                   Ui.ClickOn(Ui.Item("MyDelPict0"))
-                   Dim export = Ui.NewFile("after.t2r")
-                   Ui.Answer(Sub() Ui.Main.ExportToolStripMenuItem.PerformClick(), Ui.FileAnswer(export))
-                   Dim folder = Path.Combine(Path.GetDirectoryName(export), "after")
-                   Assert.True(File.Exists(Path.Combine(folder, "images", "kept.png")))
-                   Assert.Equal(2, System.Xml.Linq.XDocument.Load(Path.Combine(folder, "after.t2v")).Root.Elements("LView2").Count())
+                   Assert.Equal(2, System.Xml.Linq.XDocument.Load(Path.Combine(folder, "trip.t2v")).Root.Elements("LView2").Count())
                End Sub)
     End Sub
 

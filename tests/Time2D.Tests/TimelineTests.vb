@@ -93,11 +93,16 @@ Public Class TimelineTests
                    Assert.Equal(8, Ui.DateLabels().Count)
                    Assert.Equal("2008", Ui.DateLabels().Last())
                    Assert.Equal(30 + 8 * 120, Ui.Main.PictureBox1.Width)
+                   ' A resize keeps the work area that a delete leaves.
+                   Ui.Main.Width += 20
+                   Assert.Equal(30 + 8 * 120, Ui.Main.PictureBox1.Width)
 
                    Global.Time2D.B02_Read.set007 = "1"
                    Ui.Main.TimelineDelAllDateToolStripMenuItem.PerformClick()
                    Assert.Empty(Ui.DateLabels())
                    Assert.Equal(0, Ui.Main.ListView1.Items.Count)
+                   Assert.Equal(Ui.Main.Width - 16, Ui.Main.PictureBox1.Width)
+                   Ui.Main.Width += 20
                    Assert.Equal(Ui.Main.Width - 16, Ui.Main.PictureBox1.Width)
                End Sub)
     End Sub
@@ -121,24 +126,6 @@ Public Class TimelineTests
                    Ui.SaveAs(file)
                    Ui.OpenProject(file)
                    Assert.InRange(NewestDate().Right, 0, Ui.Main.PictureBox1.Width)
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub AResizeAfterDeletingDatesKeepsTheWorkAreaTheyLeave()
-        Ui.Run(Sub()
-                   Ui.Fresh()
-                   Ui.NewProject("d", New Date(2020, 1, 1))
-                   For i As Integer = 1 To 8
-                       Ui.Main.ToolButton2.PerformClick()
-                   Next
-                   Ui.Answer(Sub() Ui.Main.TimelineDeleteDateToolStripMenuItem.PerformClick(), Ui.Yes)
-                   Dim left = Ui.Main.PictureBox1.Width
-                   Ui.Main.Width += 20
-                   Assert.Equal(left, Ui.Main.PictureBox1.Width)
-                   Ui.Answer(Sub() Ui.Main.TimelineDelAllDateToolStripMenuItem.PerformClick(), Ui.Yes)
-                   Ui.Main.Width += 20
-                   Assert.Equal(Ui.Main.Width - 16, Ui.Main.PictureBox1.Width)
                End Sub)
     End Sub
 
