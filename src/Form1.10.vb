@@ -52,11 +52,12 @@ Partial Public Class Form1
                 MsgBox("There already exists a folder with the same name.")
                 Me.Cursor = Windows.Forms.Cursors.Default
             Else
-                My.Computer.FileSystem.CreateDirectory(wFolderToCreate)
-                My.Computer.FileSystem.CreateDirectory(System.IO.Path.Combine(wFolderToCreate, "images"))
-                Dim t As New XmlTextWriter(System.IO.Path.Combine(wFolderToCreate, wFName2 & ".t2v"), System.Text.Encoding.UTF8)
+                Dim t As XmlTextWriter = Nothing
 
                 Try
+                    My.Computer.FileSystem.CreateDirectory(wFolderToCreate)
+                    My.Computer.FileSystem.CreateDirectory(System.IO.Path.Combine(wFolderToCreate, "images"))
+                    t = New XmlTextWriter(System.IO.Path.Combine(wFolderToCreate, wFName2 & ".t2v"), System.Text.Encoding.UTF8)
                     ' SaveSettings runs inside the Try, so a failure there is reported the same
                     ' way as a write error.
                     SaveSettings()
@@ -121,6 +122,8 @@ Partial Public Class Form1
                             Else
                                 nImage.Save(ffile3, ImageFormat.Png)
                             End If
+                            nImage.Dispose()
+                            foImg.Dispose()
                         Next i
 
                         For Each lv In ListView2.Items
@@ -229,6 +232,7 @@ Partial Public Class Form1
                     Label0.Visible = True
                     OpenT1.Enabled = True
                 Catch ex As Exception
+                    If t IsNot Nothing Then t.Close()
                     ' After a failure, both Save and Export stay disabled; nothing in this handler
                     ' turns them back on.
                     MsgBox("An error occured while " & AppTitle & " was writing data to a file.")

@@ -226,9 +226,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub AboutMyAppToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutMyAppToolStripMenuItem.Click
-        Startup1.ShowDialog()
         Startup1.Top = Me.Top + 100
         Startup1.Left = Me.Left + (((Me.Width) - (Startup1.Width)) / 2)
+        Startup1.ShowDialog()
     End Sub
 
     Private Sub CutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CutToolStripMenuItem.Click

@@ -60,10 +60,12 @@ Partial Public Class Form1
             'clear pic1
             Graph1 = Me.PictureBox1.CreateGraphics
             Graph1.Clear(Me.PictureBox1.BackColor)
+            Graph1.Dispose()
 
             'clear pic2
             Graph2 = Me.PictureBox2.CreateGraphics
             Graph2.Clear(Me.PictureBox2.BackColor)
+            Graph2.Dispose()
 
             'disable button
             Me.ToolButton2.Enabled = False
@@ -117,6 +119,7 @@ Partial Public Class Form1
             For I = 50 To D Step tWidth
                 e.Graphics.DrawLine(NewPen, I, 0, I, 5 + LSize)
             Next
+            NewPen.Dispose()
 
         End If
     End Sub
@@ -204,6 +207,12 @@ Partial Public Class Form1
     Public Sub xCreate()
         Dim a, b, aDaysInMonth, d, e, f, i As Integer
         Dim mMonth, mYear, mDay As Integer
+
+        ' xTimeline makes tNum labels, one for each row, so there are at most tNum rows.
+        If ListView1.Items.Count >= tNum Then
+            MsgBox("You have reached the maximum number of dates to add.")
+            Exit Sub
+        End If
 
         Select Case Me.PeriodBox1.Text
             Case "d"
@@ -352,6 +361,8 @@ Partial Public Class Form1
         Dim Bool1 As Boolean = False
         Dim C As Integer
 
+        ' With no date there is nothing to delete.
+        If ListView1.Items.Count = 0 Then Exit Sub
         ' A set007 value of "1" skips the confirmation.
         If set007 <> "1" Then
             If MessageBox.Show("Are you sure you want to delete the last date?", "Confirm Closing", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then Exit Sub Else Bool1 = True
@@ -530,22 +541,23 @@ Partial Public Class Form1
         GPath.AddArc(New Rectangle(0, 0, Value1, Value2), 180, 90)
         GPath.AddArc(New Rectangle(Value3 - (Value1 - 1), 0, Value1, Value2), -90, 90)
         GPath.AddArc(New Rectangle(Value3 - (Value1 - 1), Value4 - (Value2 - 1), Value1, Value2), 0, 90)
-        GPath.AddArc(New Rectangle(0, Value4 - (Value1 - 2), Value1, Value2), 90, 90)
+        GPath.AddArc(New Rectangle(0, Value4 - (Value2 - 2), Value1, Value2), 90, 90)
         GPath.CloseFigure()
         Region = New Region(GPath)
         ' Outside the clip nothing is drawn, so the new bitmap's corners stay transparent. The
         ' image is stretched to the bounding box of the clipped region.
         Graph.Clip = Region
         Graph.DrawImage(Source, Graph.VisibleClipBounds)
+        Graph.Dispose()
+        Region.Dispose()
+        GPath.Dispose()
         Return Bmp
     End Function
 
     ''' <summary>
-    ''' The result is 2 * Border smaller each way. The image is drawn at offset (Border, Border) at
-    ''' that reduced size. For a 200x100 source with Border 10 this gives 180x80: the left and top
-    ''' 10-pixel strips stay transparent, and the right and bottom 10 pixels of the image fall
-    ''' outside the bitmap. A Border of half the width or height or more leaves no positive size,
-    ''' and the Bitmap constructor throws.
+    ''' The result is 2 * Border smaller each way, with the whole image scaled into it. For a
+    ''' 200x100 source with Border 10 this gives 180x80. A Border of half the width or height or
+    ''' more leaves no positive size, and the Bitmap constructor throws.
     ''' </summary>
     Private Function PictShrink(ByVal Source As Image, ByVal Border As Integer) As Image
         If IsNothing(Source) Then
@@ -559,7 +571,7 @@ Partial Public Class Form1
         Dim Bmp As New Bitmap(W, H)
         Dim Graph As Graphics = Graphics.FromImage(Bmp)
 
-        Graph.DrawImage(Source, Border, Border, W, H)
+        Graph.DrawImage(Source, 0, 0, W, H)
 
         Return Bmp
     End Function
@@ -591,6 +603,10 @@ Partial Public Class Form1
         Brush.SurroundColors = New Color() {Color2, Color2, Color2, Color2}
         Graph.FillRectangle(Brush, Graph.VisibleClipBounds)
         Graph.DrawImage(Source, Rec)
+        Brush.Dispose()
+        Path.Dispose()
+        Graph.Dispose()
+        Bmp1.Dispose()
 
         Return Bmp2
 

@@ -140,6 +140,7 @@ Partial Public Class Form1
             Catch Ex As FileLoadException
                 MsgBox(AppTitle & " cannot load the selected file.")
             Catch Ex As Exception
+                MsgBox(AppTitle & " cannot load the selected file.")
             End Try
         End If
     End Sub
@@ -184,7 +185,11 @@ Partial Public Class Form1
         LoadPix.Dispose()
 
         MyPictBox(k).Location = New Point(50, 50)
-        MyPictBox(k).Image = RectFrame(Rescale(bm1, w, h), bSize, pColor2, Color1)
+        Dim OldPix As Image = MyPictBox(k).Image
+        Dim FitPix As Image = Rescale(bm1, w, h)
+        MyPictBox(k).Image = RectFrame(FitPix, bSize, pColor2, Color1)
+        FitPix.Dispose()
+        If OldPix IsNot Nothing Then OldPix.Dispose()
 
         Dim myW As Integer = MyPictBox(k).Image.Width
         Dim myH As Integer = MyPictBox(k).Image.Height
@@ -199,6 +204,7 @@ Partial Public Class Form1
         ListView2.Items(k).SubItems(3).Text = 50
         ListView2.Items(k).SubItems(4).Text = bm1.Width
         ListView2.Items(k).SubItems(5).Text = bm1.Height
+        bm1.Dispose()
 
         MyPictBox(k).BringToFront()
         MyPictBox(k).Visible = True
@@ -228,7 +234,11 @@ Partial Public Class Form1
         LoadPix.Dispose()
 
         MyPictBox(k).Location = New Point(x, y)
-        MyPictBox(k).Image = RectFrame(Rescale(bm1, w, h), bSize, pColor2, Color1)
+        Dim OldPix As Image = MyPictBox(k).Image
+        Dim FitPix As Image = Rescale(bm1, w, h)
+        MyPictBox(k).Image = RectFrame(FitPix, bSize, pColor2, Color1)
+        FitPix.Dispose()
+        If OldPix IsNot Nothing Then OldPix.Dispose()
 
         Dim myW As Integer = MyPictBox(k).Image.Width
         Dim myH As Integer = MyPictBox(k).Image.Height
@@ -241,6 +251,7 @@ Partial Public Class Form1
         ListView2.Items(k).SubItems(4).Text = bm1.Width
         ListView2.Items(k).SubItems(5).Text = bm1.Height
         ListView2.Items(k).SubItems(10).Text = Von
+        bm1.Dispose()
 
         MyPictBox(k).BringToFront()
         MyPictBox(k).Visible = True
@@ -375,7 +386,12 @@ Partial Public Class Form1
                 Pix3.Dispose()
 
                 ' The preview is fitted to 94 x 94 and given a 1 px white frame.
-                Form4.PictureBoxB1.Image = RectFrame3(Rescale(bm1, 94, 94), 1, Color.White)
+                Dim OldPix As Image = Form4.PictureBoxB1.Image
+                Dim FitPix As Image = Rescale(bm1, 94, 94)
+                Form4.PictureBoxB1.Image = RectFrame3(FitPix, 1, Color.White)
+                FitPix.Dispose()
+                bm1.Dispose()
+                If OldPix IsNot Nothing Then OldPix.Dispose()
 
             Else
 

@@ -25,6 +25,7 @@ Partial Public Class Form1
                 ' The line is vertical at the row's x plus width and runs from its y to the canvas
                 ' bottom. For example, x 30, width 100 and y 40 draw at x 130 from 40 down.
                 e.Graphics.DrawLine(LinePen, CInt(LineX) + CInt(LineW), CInt(LineY), CInt(LineX) + CInt(LineW), PictureBox1.Height)
+                LinePen.Dispose()
             End If
         Next
     End Sub
@@ -161,6 +162,11 @@ Partial Public Class Form1
             MyPictBox(n).Visible = False
         Next
         PictureBox1.Refresh()
+        ' As for a single delete, the Picture page shows no picture.
+        If Form4Box1.Text = "1" Then
+            Tab0Null()
+            Tab0Disabled()
+        End If
     End Sub
 
     Public Sub tCreate()

@@ -16,8 +16,9 @@ Partial Public Class Form1
             'displays dialog
             Me.Cursor = Cursors.WaitCursor
             Dim File1 = DSDlg.FileName
-            Dim DB1 As New Xml.XmlTextWriter(File1, System.Text.Encoding.UTF8)
+            Dim DB1 As Xml.XmlTextWriter = Nothing
             Try
+                DB1 = New Xml.XmlTextWriter(File1, System.Text.Encoding.UTF8)
                 SaveSettings()
                 With DB1
                     'Use indention
@@ -163,6 +164,7 @@ Partial Public Class Form1
                 SaveToolStripMenuItem.Enabled = True
                 Me.Text = AppTitle & " " & FileO
             Catch ex As Exception
+                If DB1 IsNot Nothing Then DB1.Close()
                 MsgBox("An error occured while " & AppTitle & " was writing data to a file.")
                 SaveToolStripMenuItem.Enabled = False
                 ExportToolStripMenuItem.Enabled = False
@@ -181,8 +183,9 @@ Partial Public Class Form1
         Else
             Me.Cursor = Cursors.WaitCursor
             Dim File1 = FileO
-            Dim DB1 As New Xml.XmlTextWriter(File1, System.Text.Encoding.UTF8)
+            Dim DB1 As Xml.XmlTextWriter = Nothing
             Try
+                DB1 = New Xml.XmlTextWriter(File1, System.Text.Encoding.UTF8)
                 SaveSettings()
                 With DB1
                     'Use indention
@@ -324,6 +327,7 @@ Partial Public Class Form1
                 Label0.Visible = True
                 OpenT1.Enabled = True
             Catch ex As Exception
+                If DB1 IsNot Nothing Then DB1.Close()
                 MsgBox("An error occured while " & AppTitle & " was writing data to a file.")
                 SaveToolStripMenuItem.Enabled = False
                 ExportToolStripMenuItem.Enabled = False

@@ -57,51 +57,6 @@ Partial Public Class Form1
             End If
         End If
 
-        ''Cross the point of no return to setpup a new project
-        If crossSetup = True Then
-            ' This clearing runs before the file dialog opens. If the user then cancels the
-            ' dialog, the canvas and lists stay empty.
-            ListView1.Items.Clear()
-            ListView2.Items.Clear()
-            ListView3.Items.Clear()
-            ListView4.Items.Clear()
-
-            For iTemp = 0 To bNum - 1
-                PictureBox1.Controls.Clear()
-            Next
-            ' The status line goes back on the work area.
-            PictureBox1.Controls.Add(Label0)
-
-            For iTemp = 0 To tNum - 1
-                PictureBox2.Controls.Clear()
-            Next
-
-            ' This paints over anything drawn directly on both boxes with their current background
-            ' colour. These Graphics objects only affect what is on screen right now.
-            Dim clearG1 As Graphics = PictureBox1.CreateGraphics
-            clearG1.Clear(PictureBox1.BackColor)
-
-            Dim clearG2 As Graphics = PictureBox2.CreateGraphics
-            clearG2.Clear(PictureBox2.BackColor)
-
-            ToolButton2.Enabled = False
-            ToolButton3.Enabled = False
-            ToolButton4.Enabled = False
-
-            TimelineToolStripMenuItem.Enabled = False
-            PictureToolStripMenuItem.Enabled = False
-
-            ' Form4's index boxes are blanked and the form is closed only when Form4Box1 holds
-            ' "1".
-            If Form4Box1.Text = "1" Then
-                Form4.IndexBoxB1.Text = ""
-                Form4.IndexBoxC1.Text = ""
-                Form4.IndexBoxD1.Text = ""
-                Form4.Close()
-            End If
-
-        End If
-
         fDialog = New OpenFileDialog
         fDialog.Filter = "Project Files (t2d)|*.t2d"
 
@@ -116,6 +71,53 @@ Partial Public Class Form1
 
         ' Cancel skips the whole load and only resets the cursor.
         If fDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+            ''Cross the point of no return to setpup a new project
+            If crossSetup = True Then
+                ' This clearing runs only once a file is chosen, so Cancel in the dialog leaves the
+                ' running project as it was.
+                ListView1.Items.Clear()
+                ListView2.Items.Clear()
+                ListView3.Items.Clear()
+                ListView4.Items.Clear()
+
+                For iTemp = 0 To bNum - 1
+                    PictureBox1.Controls.Clear()
+                Next
+                ' The status line goes back on the work area.
+                PictureBox1.Controls.Add(Label0)
+
+                For iTemp = 0 To tNum - 1
+                    PictureBox2.Controls.Clear()
+                Next
+
+                ' This paints over anything drawn directly on both boxes with their current
+                ' background colour. These Graphics objects only affect what is on screen right now.
+                Dim clearG1 As Graphics = PictureBox1.CreateGraphics
+                clearG1.Clear(PictureBox1.BackColor)
+                clearG1.Dispose()
+
+                Dim clearG2 As Graphics = PictureBox2.CreateGraphics
+                clearG2.Clear(PictureBox2.BackColor)
+                clearG2.Dispose()
+
+                ToolButton2.Enabled = False
+                ToolButton3.Enabled = False
+                ToolButton4.Enabled = False
+
+                TimelineToolStripMenuItem.Enabled = False
+                PictureToolStripMenuItem.Enabled = False
+
+                ' Form4's index boxes are blanked and the form is closed only when Form4Box1 holds
+                ' "1".
+                If Form4Box1.Text = "1" Then
+                    Form4.IndexBoxB1.Text = ""
+                    Form4.IndexBoxC1.Text = ""
+                    Form4.IndexBoxD1.Text = ""
+                    Form4.Close()
+                End If
+
+            End If
+
             Try
                 Me.Cursor = Cursors.WaitCursor
 

@@ -67,10 +67,14 @@ Public Class JoinTests
                    Ui.AddPicture(Ui.ImageFile("all1.png", 40, 30))
                    Ui.AddPicture(Ui.ImageFile("all2.png", 40, 30))
                    Assert.Equal(2, Ui.Main.ListView2.Items.Count)
+                   Ui.ClickOn(Ui.Item("MyPictBox1"))
                    Ui.Main.PictureDeleteAllToolStripMenuItem.PerformClick()
                    Assert.Equal(0, Ui.Main.ListView2.Items.Count)
                    Assert.False(Ui.Item("MyPictBox0").Visible)
                    Assert.False(Ui.Item("MyPictBox1").Visible)
+                   ' The Properties window no longer shows a picture to edit.
+                   Assert.Equal("", Ui.F4.IndexBoxB1.Text)
+                   Assert.False(Ui.F4.TabPage1.Enabled)
                End Sub)
     End Sub
 

@@ -72,6 +72,12 @@ Public Class ProjectFileTests
                    Dim field = DirectCast(Ui.Item("MyRichText0"), RichTextBox)
                    field.SelectionFont = New Font(field.Font, FontStyle.Bold)
                    field.SelectedText = "Siege"
+                   ' Cancel in the file dialog leaves the running project as it was.
+                   Ui.Answer(Sub() Ui.Main.OpenToolStripMenuItem1.PerformClick(), Ui.Yes, Sub(d) Ui.Press(d, "Cancel"))
+                   Assert.Equal(1, Ui.Main.ListView1.Items.Count)
+                   Assert.Equal(1, Ui.DateLabels().Count)
+                   Assert.Same(field, Ui.Item("MyRichText0"))
+                   Assert.True(Ui.Main.TimelineToolStripMenuItem.Enabled)
                    Dim file = Ui.NewFile("over.t2d")
                    Ui.SaveAs(file)
                    Ui.OpenProject(file)
@@ -103,6 +109,24 @@ Public Class ProjectFileTests
                    Ui.Choose(Ui.Main.SaveToolStripMenuItem)
                    Ui.OpenProject(file)
                    Assert.Equal(2, Ui.Main.ListView3.Items.Count)
+
+                   ' A file that another program holds is not written, and the program says so.
+                   Dim told As New List(Of String)
+                   Dim ok = Sub(d As Form)
+                                told.Add(Ui.MessageText(d))
+                                Ui.Press(d, "OK")
+                            End Sub
+                   Using held As New FileStream(file, FileMode.Open, FileAccess.Read, FileShare.None)
+                       Ui.Answer(Sub() Ui.Main.SaveToolStripMenuItem.PerformClick(), ok)
+                       ' Save is pressed after the answer returns, so that the question whether to replace the file can be answered too.
+                       Dim replace = Sub(d As Form)
+                                         Ui.FindAll(Of ComboBox)(d).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                                         d.BeginInvoke(New MethodInvoker(Sub() Ui.Press(d, "Save")))
+                                     End Sub
+                       Ui.Answer(Sub() Ui.Main.SaveAsToolStripMenuItem.PerformClick(), replace, Sub(d) Ui.Press(d, "OK"), ok)
+                   End Using
+                   Assert.Equal({"An error occured while Time2D was writing data to a file.", "An error occured while Time2D was writing data to a file."}, told)
+                   Assert.Same(Cursors.Default, Ui.Main.Cursor)
                End Sub)
     End Sub
 

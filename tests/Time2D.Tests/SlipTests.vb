@@ -104,6 +104,15 @@ Public Class SlipTests
                        Assert.Equal(New Size(192, 96), img.Size)
                    End Using
                    Assert.Equal(2, System.Xml.Linq.XDocument.Load(Path.Combine(folder, "trip.t2v")).Root.Elements("LView2").Count())
+                   ' Where a file stands in the way of the folder, the program says so.
+                   Dim blocked = Ui.NewFile("plan.t2r")
+                   File.WriteAllText(Path.Combine(Path.GetDirectoryName(blocked), "plan"), "")
+                   Dim told As String = ""
+                   Ui.Answer(Sub() Ui.Main.ExportToolStripMenuItem.PerformClick(), Ui.FileAnswer(blocked), Sub(d)
+                                                                                                              told = Ui.MessageText(d)
+                                                                                                              Ui.Press(d, "OK")
+                                                                                                          End Sub)
+                   Assert.Equal("An error occured while Time2D was writing data to a file.", told)
                End Sub)
     End Sub
 

@@ -29,6 +29,20 @@ Public Class TimelineTests
                    Next
                    Assert.Equal(30 + 8 * 120, Ui.Main.PictureBox1.Width)
                    Assert.Equal(30 + 8 * 120, Ui.Main.PictureBox2.Width)
+                   ' A project has a label for each of its tNum dates, which its file keeps; one more is refused.
+                   Dim file = Ui.NewFile("eight.t2d")
+                   Ui.SaveAs(file)
+                   Dim doc = Xml.Linq.XDocument.Load(file)
+                   doc.Root.Elements("LBox1").ElementAt(5).Element("Value").Value = "8"
+                   doc.Save(file)
+                   Ui.OpenProject(file)
+                   Dim told As String = ""
+                   Ui.Answer(Sub() Ui.Main.TimelineAddDateToolStripMenuItem.PerformClick(), Sub(d)
+                                                                                                 told = Ui.MessageText(d)
+                                                                                                 Ui.Press(d, "OK")
+                                                                                             End Sub)
+                   Assert.Equal("You have reached the maximum number of dates to add.", told)
+                   Assert.Equal(8, Ui.Main.ListView1.Items.Count)
                End Sub)
     End Sub
 
@@ -104,6 +118,9 @@ Public Class TimelineTests
                    Assert.Equal(Ui.Main.Width - 16, Ui.Main.PictureBox1.Width)
                    Ui.Main.Width += 20
                    Assert.Equal(Ui.Main.Width - 16, Ui.Main.PictureBox1.Width)
+                   ' Delete Last Date, chosen before the menu turns it off, finds no date and deletes nothing.
+                   Ui.Main.TimelineDeleteDateToolStripMenuItem.PerformClick()
+                   Assert.Equal(0, Ui.Main.ListView1.Items.Count)
                End Sub)
     End Sub
 

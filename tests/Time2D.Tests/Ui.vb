@@ -129,6 +129,11 @@ Public Module Ui
 
     Public ReadOnly Yes As Action(Of Form) = Sub(d) Press(d, "Yes")
 
+    ''' <summary>The text of a message box, which Mono paints itself.</summary>
+    Public Function MessageText(ByVal d As Form) As String
+        Return CStr(d.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(d))
+    End Function
+
     ''' <summary>The answer to a file dialog: the path, then its Open or Save button.</summary>
     Public Function FileAnswer(ByVal file As String) As Action(Of Form)
         Return Sub(d)
