@@ -108,7 +108,7 @@ Public Class Form2
         Dim iWidth As Integer = CInt(image.Width * ratio)
         Dim iHeight As Integer = CInt(image.Height * ratio)
 
-        g.FillRectangle(New SolidBrush(Color.White), 0, 0, w, h)
+        g.FillRectangle(Brushes.White, 0, 0, w, h)
         g.DrawImage(image, (w - iWidth) \ 2, (h - iHeight) \ 2, _
           iWidth, iHeight)
 
@@ -156,85 +156,91 @@ Public Class Form2
 
         Me.Cursor = Cursors.WaitCursor
 
-        If RadioButton1a.Checked = True Then
-            If CheckBoxR1.Checked = True Then
-                oneFilePaths = GetFiles(s, "*.bmp", True)
-            Else
-                oneFilePaths = GetFiles(s, "*.bmp", False)
+        ' A file of the format that is no picture, or a subfolder that cannot be read, stops the
+        ' listing with a message; the pictures listed so far stay.
+        Try
+            If RadioButton1a.Checked = True Then
+                If CheckBoxR1.Checked = True Then
+                    oneFilePaths = GetFiles(s, "*.bmp", True)
+                Else
+                    oneFilePaths = GetFiles(s, "*.bmp", False)
+                End If
+                ' The image size matches the 60 by 48 thumbnails, so the list shows them without
+                ' rescaling.
+                ImageList1.ImageSize = New Size(w, h)
+
+                ListView1.LargeImageList = ImageList1
+
+                For i = 0 To oneFilePaths.Length - 1
+                    ' Image.FromFile keeps the file open until disposal, so the original is released
+                    ' right after its thumbnail is made.
+                    Dim original As Image = Image.FromFile(oneFilePaths(i))
+                    Dim thumbnail As Image = CreateThumbnail(original, w, h)
+                    ImageList1.Images.Add(thumbnail)
+                    ' The item text is the full path; the selection and double-click handlers read
+                    ' it back from SubItems(0).
+                    ListView1.Items.Add(oneFilePaths(i), i)
+                    original.Dispose()
+                Next i
+
+            ElseIf RadioButton1b.Checked = True Then
+                If CheckBoxR1.Checked = True Then
+                    oneFilePaths = GetFiles(s, "*.jpg", True)
+                Else
+                    oneFilePaths = GetFiles(s, "*.jpg", False)
+                End If
+                ImageList1.ImageSize = New Size(w, h)
+
+                ListView1.LargeImageList = ImageList1
+
+                For i = 0 To oneFilePaths.Length - 1
+                    Dim original As Image = Image.FromFile(oneFilePaths(i))
+                    Dim thumbnail As Image = CreateThumbnail(original, w, h)
+                    ImageList1.Images.Add(thumbnail)
+                    ListView1.Items.Add(oneFilePaths(i), i)
+                    original.Dispose()
+                Next i
+
+            ElseIf RadioButton1c.Checked = True Then
+                If CheckBoxR1.Checked = True Then
+                    oneFilePaths = GetFiles(s, "*.png", True)
+                Else
+                    oneFilePaths = GetFiles(s, "*.png", False)
+                End If
+                ImageList1.ImageSize = New Size(w, h)
+
+                ListView1.LargeImageList = ImageList1
+
+                For i = 0 To oneFilePaths.Length - 1
+                    Dim original As Image = Image.FromFile(oneFilePaths(i))
+                    Dim thumbnail As Image = CreateThumbnail(original, w, h)
+                    ImageList1.Images.Add(thumbnail)
+                    ListView1.Items.Add(oneFilePaths(i), i)
+                    original.Dispose()
+                Next i
+
+            ElseIf RadioButton1d.Checked = True Then
+                If CheckBoxR1.Checked = True Then
+                    oneFilePaths = GetFiles(s, "*.tif", True)
+                Else
+                    oneFilePaths = GetFiles(s, "*.tif", False)
+                End If
+                ImageList1.ImageSize = New Size(w, h)
+
+                ListView1.LargeImageList = ImageList1
+
+                For i = 0 To oneFilePaths.Length - 1
+                    Dim original As Image = Image.FromFile(oneFilePaths(i))
+                    Dim thumbnail As Image = CreateThumbnail(original, w, h)
+                    ImageList1.Images.Add(thumbnail)
+                    ListView1.Items.Add(oneFilePaths(i), i)
+                    original.Dispose()
+                Next i
+
             End If
-            ' The image size matches the 60 by 48 thumbnails, so the list shows them without
-            ' rescaling.
-            ImageList1.ImageSize = New Size(w, h)
-
-            ListView1.LargeImageList = ImageList1
-
-            For i = 0 To oneFilePaths.Length - 1
-                ' Image.FromFile keeps the file open until disposal, so the original is released
-                ' right after its thumbnail is made.
-                Dim original As Image = Image.FromFile(oneFilePaths(i))
-                Dim thumbnail As Image = CreateThumbnail(original, w, h)
-                ImageList1.Images.Add(thumbnail)
-                ' The item text is the full path; the selection and double-click handlers read it
-                ' back from SubItems(0).
-                ListView1.Items.Add(oneFilePaths(i), i)
-                original.Dispose()
-            Next i
-
-        ElseIf RadioButton1b.Checked = True Then
-            If CheckBoxR1.Checked = True Then
-                oneFilePaths = GetFiles(s, "*.jpg", True)
-            Else
-                oneFilePaths = GetFiles(s, "*.jpg", False)
-            End If
-            ImageList1.ImageSize = New Size(w, h)
-
-            ListView1.LargeImageList = ImageList1
-
-            For i = 0 To oneFilePaths.Length - 1
-                Dim original As Image = Image.FromFile(oneFilePaths(i))
-                Dim thumbnail As Image = CreateThumbnail(original, w, h)
-                ImageList1.Images.Add(thumbnail)
-                ListView1.Items.Add(oneFilePaths(i), i)
-                original.Dispose()
-            Next i
-
-        ElseIf RadioButton1c.Checked = True Then
-            If CheckBoxR1.Checked = True Then
-                oneFilePaths = GetFiles(s, "*.png", True)
-            Else
-                oneFilePaths = GetFiles(s, "*.png", False)
-            End If
-            ImageList1.ImageSize = New Size(w, h)
-
-            ListView1.LargeImageList = ImageList1
-
-            For i = 0 To oneFilePaths.Length - 1
-                Dim original As Image = Image.FromFile(oneFilePaths(i))
-                Dim thumbnail As Image = CreateThumbnail(original, w, h)
-                ImageList1.Images.Add(thumbnail)
-                ListView1.Items.Add(oneFilePaths(i), i)
-                original.Dispose()
-            Next i
-
-        ElseIf RadioButton1d.Checked = True Then
-            If CheckBoxR1.Checked = True Then
-                oneFilePaths = GetFiles(s, "*.tif", True)
-            Else
-                oneFilePaths = GetFiles(s, "*.tif", False)
-            End If
-            ImageList1.ImageSize = New Size(w, h)
-
-            ListView1.LargeImageList = ImageList1
-
-            For i = 0 To oneFilePaths.Length - 1
-                Dim original As Image = Image.FromFile(oneFilePaths(i))
-                Dim thumbnail As Image = CreateThumbnail(original, w, h)
-                ImageList1.Images.Add(thumbnail)
-                ListView1.Items.Add(oneFilePaths(i), i)
-                original.Dispose()
-            Next i
-
-        End If
+        Catch ex As Exception
+            MsgBox(Form1.AppTitle & " cannot load the pictures of the selected directory.")
+        End Try
 
         Me.Cursor = Cursors.Default
         ' With no format selected, nothing is loaded and the count shows 0.
@@ -253,7 +259,12 @@ Public Class Form2
         Dim w As Integer = 60
         Dim h As Integer = 48
 
-        Dim s As String = IO.Path.GetFullPath(FolderBox2.Text)
+        ' An empty or malformed folder text has no full path and counts as not found.
+        Dim s As String = ""
+        Try
+            s = IO.Path.GetFullPath(FolderBox2.Text)
+        Catch ex As Exception
+        End Try
 
         If IO.Directory.Exists(s) = False Then
             MsgBox("The selected directory cannot be found.")
@@ -284,78 +295,84 @@ Public Class Form2
 
         Me.Cursor = Cursors.WaitCursor
 
-        If RadioButton2a.Checked = True Then
-            If CheckBoxR2.Checked = True Then
-                oneFilePaths = GetFiles(s, "*.bmp", True)
-            Else
-                oneFilePaths = GetFiles(s, "*.bmp", False)
+        ' A file of the format that is no picture, or a subfolder that cannot be read, stops the
+        ' listing with a message; the pictures listed so far stay.
+        Try
+            If RadioButton2a.Checked = True Then
+                If CheckBoxR2.Checked = True Then
+                    oneFilePaths = GetFiles(s, "*.bmp", True)
+                Else
+                    oneFilePaths = GetFiles(s, "*.bmp", False)
+                End If
+                ImageList2.ImageSize = New Size(w, h)
+
+                ListView2.LargeImageList = ImageList2
+
+                For i = 0 To oneFilePaths.Length - 1
+                    Dim original As Image = Image.FromFile(oneFilePaths(i))
+                    Dim thumbnail As Image = CreateThumbnail(original, w, h)
+                    ImageList2.Images.Add(thumbnail)
+                    ListView2.Items.Add(oneFilePaths(i), i)
+                    original.Dispose()
+                Next i
+
+            ElseIf RadioButton2b.Checked = True Then
+                If CheckBoxR2.Checked = True Then
+                    oneFilePaths = GetFiles(s, "*.jpg", True)
+                Else
+                    oneFilePaths = GetFiles(s, "*.jpg", False)
+                End If
+                ImageList2.ImageSize = New Size(w, h)
+
+                ListView2.LargeImageList = ImageList2
+
+                For i = 0 To oneFilePaths.Length - 1
+                    Dim original As Image = Image.FromFile(oneFilePaths(i))
+                    Dim thumbnail As Image = CreateThumbnail(original, w, h)
+                    ImageList2.Images.Add(thumbnail)
+                    ListView2.Items.Add(oneFilePaths(i), i)
+                    original.Dispose()
+                Next i
+
+            ElseIf RadioButton2c.Checked = True Then
+                If CheckBoxR2.Checked = True Then
+                    oneFilePaths = GetFiles(s, "*.png", True)
+                Else
+                    oneFilePaths = GetFiles(s, "*.png", False)
+                End If
+
+                ImageList2.ImageSize = New Size(w, h)
+                ListView2.LargeImageList = ImageList2
+
+                For i = 0 To oneFilePaths.Length - 1
+                    Dim original As Image = Image.FromFile(oneFilePaths(i))
+                    Dim thumbnail As Image = CreateThumbnail(original, w, h)
+                    ImageList2.Images.Add(thumbnail)
+                    ListView2.Items.Add(oneFilePaths(i), i)
+                    original.Dispose()
+                Next i
+
+            ElseIf RadioButton2d.Checked = True Then
+                If CheckBoxR2.Checked = True Then
+                    oneFilePaths = GetFiles(s, "*.tif", True)
+                Else
+                    oneFilePaths = GetFiles(s, "*.tif", False)
+                End If
+                ImageList2.ImageSize = New Size(w, h)
+
+                ListView2.LargeImageList = ImageList2
+                For i = 0 To oneFilePaths.Length - 1
+                    Dim original As Image = Image.FromFile(oneFilePaths(i))
+                    Dim thumbnail As Image = CreateThumbnail(original, w, h)
+                    ImageList2.Images.Add(thumbnail)
+                    ListView2.Items.Add(oneFilePaths(i), i)
+                    original.Dispose()
+                Next i
+
             End If
-            ImageList2.ImageSize = New Size(w, h)
-
-            ListView2.LargeImageList = ImageList2
-
-            For i = 0 To oneFilePaths.Length - 1
-                Dim original As Image = Image.FromFile(oneFilePaths(i))
-                Dim thumbnail As Image = CreateThumbnail(original, w, h)
-                ImageList2.Images.Add(thumbnail)
-                ListView2.Items.Add(oneFilePaths(i), i)
-                original.Dispose()
-            Next i
-
-        ElseIf RadioButton2b.Checked = True Then
-            If CheckBoxR2.Checked = True Then
-                oneFilePaths = GetFiles(s, "*.jpg", True)
-            Else
-                oneFilePaths = GetFiles(s, "*.jpg", False)
-            End If
-            ImageList2.ImageSize = New Size(w, h)
-
-            ListView2.LargeImageList = ImageList2
-
-            For i = 0 To oneFilePaths.Length - 1
-                Dim original As Image = Image.FromFile(oneFilePaths(i))
-                Dim thumbnail As Image = CreateThumbnail(original, w, h)
-                ImageList2.Images.Add(thumbnail)
-                ListView2.Items.Add(oneFilePaths(i), i)
-                original.Dispose()
-            Next i
-
-        ElseIf RadioButton2c.Checked = True Then
-            If CheckBoxR2.Checked = True Then
-                oneFilePaths = GetFiles(s, "*.png", True)
-            Else
-                oneFilePaths = GetFiles(s, "*.png", False)
-            End If
-
-            ImageList2.ImageSize = New Size(w, h)
-            ListView2.LargeImageList = ImageList2
-
-            For i = 0 To oneFilePaths.Length - 1
-                Dim original As Image = Image.FromFile(oneFilePaths(i))
-                Dim thumbnail As Image = CreateThumbnail(original, w, h)
-                ImageList2.Images.Add(thumbnail)
-                ListView2.Items.Add(oneFilePaths(i), i)
-                original.Dispose()
-            Next i
-
-        ElseIf RadioButton2d.Checked = True Then
-            If CheckBoxR2.Checked = True Then
-                oneFilePaths = GetFiles(s, "*.tif", True)
-            Else
-                oneFilePaths = GetFiles(s, "*.tif", False)
-            End If
-            ImageList2.ImageSize = New Size(w, h)
-
-            ListView2.LargeImageList = ImageList2
-            For i = 0 To oneFilePaths.Length - 1
-                Dim original As Image = Image.FromFile(oneFilePaths(i))
-                Dim thumbnail As Image = CreateThumbnail(original, w, h)
-                ImageList2.Images.Add(thumbnail)
-                ListView2.Items.Add(oneFilePaths(i), i)
-                original.Dispose()
-            Next i
-
-        End If
+        Catch ex As Exception
+            MsgBox(Form1.AppTitle & " cannot load the pictures of the selected directory.")
+        End Try
 
         Me.Cursor = Cursors.Default
         NumBox2.Text = ListView2.Items.Count
@@ -421,6 +438,7 @@ Public Class Form2
                 FolderBox2.Text = .SelectedPath
             End If
         End With
+        myFolder.Dispose()
     End Sub
 #End Region
 
@@ -440,14 +458,18 @@ Public Class Form2
             ReloadButton1.Enabled = False
         End If
 
-        Dim defpath As String = IO.Path.GetFullPath(FolderBox2.Text)
         ' GetFullPath returns the text unchanged only when it is already a full, normalized path.
         ' In that case recursion on the second tab is switched off on every tick unless set005 is
-        ' "1". A relative or unnormalized path leaves the check box alone.
-        If FolderBox2.Text = defpath _
-         AndAlso B02_Read.set005 <> "1" Then
-            CheckBoxR2.Checked = False
-        End If
+        ' "1". A relative or unnormalized path leaves the check box alone, and so does an empty or
+        ' malformed one, for which GetFullPath throws.
+        Try
+            Dim defpath As String = IO.Path.GetFullPath(FolderBox2.Text)
+            If FolderBox2.Text = defpath _
+             AndAlso B02_Read.set005 <> "1" Then
+                CheckBoxR2.Checked = False
+            End If
+        Catch ex As Exception
+        End Try
 
         If RadioButton2a.Checked = True _
          Or RadioButton2b.Checked = True _
@@ -525,6 +547,7 @@ Public Class Form2
                 myPicture.Dispose()
                 myWidth = myImage.Width
                 myHeight = myImage.Height
+                myImage.Dispose()
                 myaWidth = 50
                 myaHeight = 50
                 bfilModTxt = ""
@@ -663,6 +686,7 @@ Public Class Form2
                 myPicture.Dispose()
                 myWidth = myImage.Width
                 myHeight = myImage.Height
+                myImage.Dispose()
                 myaWidth = 50
                 myaHeight = 50
                 bfilModTxt = ""

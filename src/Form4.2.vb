@@ -47,6 +47,7 @@ Partial Public Class Form4
         For Each family1 In fontfamilies
             ComboBoxD1.Items.Add(family1.Name)
         Next
+        fonts.Dispose()
         ComboBox1.SelectedIndex = 0
         ' ComboBox2 and ComboBoxD2 get no items in this method, so index 0 only works if they
         ' already hold items; otherwise setting it throws.

@@ -422,7 +422,7 @@ Partial Public Class Form4
 
     ''' <summary>
     ''' Subitem 12 is written whether or not the dialog was accepted. This handler has no Try, so
-    ''' IndexBoxB1 must hold a valid row index of ListView2.
+    ''' IndexBoxB1 must be empty, with no picture shown, or hold a valid row index of ListView2.
     ''' </summary>
     Private Sub ColorButton3a_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ColorButton3a.Click
         Dim ColorPicker As New ColorDialog
@@ -436,6 +436,7 @@ Partial Public Class Form4
             RGBBoxC3.Text = ColorPicker.Color.R.ToString & "," & ColorPicker.Color.G.ToString & "," & ColorPicker.Color.B.ToString 'Display the RGB value.
         End If
 
+        If IndexBoxB1.Text = "" Then Exit Sub
         Index = IndexBoxB1.Text 'Get the Index.
         Form1.ListView2.Items(Index).SubItems(12).Text = RGBBoxC3.Text 'Overlay color makes the PictureBox1 invisible.
         ' Refresh invalidates and repaints at once, so the change shows without waiting for the
@@ -452,6 +453,7 @@ Partial Public Class Form4
         RGBBoxC3.Text = "255,255,255"
 
         Dim Index As Integer
+        If IndexBoxB1.Text = "" Then Exit Sub
         Index = IndexBoxB1.Text
         Form1.ListView2.Items(Index).SubItems(12).Text = RGBBoxC3.Text
         Form1.PictureBox1.Refresh()
@@ -521,10 +523,11 @@ Partial Public Class Form4
     End Sub
 
     ''' <summary>
-    ''' No Try here, so IndexBoxB1 must hold a valid index.
+    ''' No Try here, so IndexBoxB1 must be empty, with no picture shown, or hold a valid index.
     ''' </summary>
     Private Sub BringButtonB1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BringButtonB1.Click 'Brings the Current Control in Tab 2, to the front of all other controls.
         Dim Index As Integer
+        If IndexBoxB1.Text = "" Then Exit Sub
         Index = IndexBoxB1.Text 'Get the current index.
         Form1.pBring2Front(Index) 'Bring to the front.
     End Sub

@@ -17,9 +17,11 @@ Partial Public Class Form4
 
 
     ''' <summary>
-    ''' Expects IndexBoxC1 to hold the selected label's index.
+    ''' Expects IndexBoxC1 to hold the selected label's index; with no label selected it does
+    ''' nothing.
     ''' </summary>
     Private Sub BringButtonC1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BringButtonC1.Click
+        If IndexBoxC1.Text = "" Then Exit Sub
         Dim i As Integer = CInt(IndexBoxC1.Text)
         Form1.lBring2Front(i)
     End Sub
@@ -170,11 +172,15 @@ Partial Public Class Form4
         Dim TSizeStr As String = TSizeBox1.Text
         Dim TSize As Integer
         ' An empty or "0" size falls back to 10 points, so the font is never built with a zero
-        ' size.
+        ' size. A size that is no number, as while one is typed into the combo, applies nothing.
         If TSizeStr = "" Or TSizeStr = "0" Then
             TSize = 10
         Else
-            TSize = CInt(TSizeStr)
+            Try
+                TSize = CInt(TSizeStr)
+            Catch ex As Exception
+                Exit Sub
+            End Try
         End If
 
         ' Font entry 0 stands for the default face, so the name from the combo is used only for
@@ -317,9 +323,11 @@ Partial Public Class Form4
 #Region "Page4 | RText Settings"
 
     ''' <summary>
-    ''' Expects IndexBoxD1 to hold the selected rich-text item's index.
+    ''' Expects IndexBoxD1 to hold the selected rich-text item's index; with none selected it does
+    ''' nothing.
     ''' </summary>
     Private Sub BringButtonD1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BringButtonD1.Click
+        If IndexBoxD1.Text = "" Then Exit Sub
         Dim i As Integer = CInt(IndexBoxD1.Text)
         Form1.rBring2Front(i)
     End Sub

@@ -201,7 +201,7 @@ Partial Class Form4
         '
         Me.PasteToolStripMenuItem.Image = Global.Time2D.My.Resources.Resources.PasteHS
         Me.PasteToolStripMenuItem.Name = "PasteToolStripMenuItem"
-        Me.PasteToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
+        Me.PasteToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.V), System.Windows.Forms.Keys)
         Me.PasteToolStripMenuItem.Size = New System.Drawing.Size(153, 22)
         Me.PasteToolStripMenuItem.Text = "&Paste"
         '

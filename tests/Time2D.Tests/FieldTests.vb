@@ -58,6 +58,10 @@ Public Class FieldTests
                    Assert.Equal("Battle", label.Text)
                    Dim row = Ui.Main.ListView3.Items(0)
                    Assert.Equal({"150", "20", "40", "60", Family(), "200,10,20", "14", "1", "0", "0", "1", "Battle"}, Enumerable.Range(0, 12).Select(Function(i) row.SubItems(i).Text))
+                   ' A typed size that is no number changes nothing.
+                   f4.ComboBox2.Text = "1x"
+                   Assert.Equal(14.0F, label.Font.Size)
+                   Assert.Equal("14", row.SubItems(6).Text)
 
                    f4.BringButtonC1.PerformClick()
                    Assert.Equal(0, Ui.Main.PictureBox1.Controls.GetChildIndex(label))

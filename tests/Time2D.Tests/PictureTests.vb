@@ -61,6 +61,23 @@ Public Class PictureTests
                    Ui.F2.ReloadButton2.PerformClick()
                    Assert.Equal("3", Ui.F2.NumBox2.Text)
 
+                   ' A file of the format that is no picture, or an empty folder box, is told.
+                   Dim told As New List(Of String)
+                   Dim ok = Sub(d As Form)
+                                told.Add(Ui.MessageText(d))
+                                Ui.Press(d, "OK")
+                            End Sub
+                   File.WriteAllText(Path.Combine(folder, "sub", "bad.png"), "no picture")
+                   Ui.Answer(Sub() Ui.F2.ReloadButton2.PerformClick(), ok)
+                   File.Delete(Path.Combine(folder, "sub", "bad.png"))
+                   Assert.Same(Cursors.Default, Ui.F2.Cursor)
+                   Ui.F2.FolderBox2.Text = ""
+                   Ui.Pump(300)
+                   Ui.Answer(Sub() Ui.F2.ReloadButton2.PerformClick(), ok)
+                   Assert.Equal({"Time2D cannot load the pictures of the selected directory.", "The selected directory cannot be found."}, told)
+                   Ui.F2.FolderBox2.Text = folder
+                   Ui.F2.ReloadButton2.PerformClick()
+
                    ' The My Pictures tab lists its own folder.
                    Directory.CreateDirectory(Path.Combine(Ui.ConfigHome, "Pictures"))
                    File.Copy(Path.Combine(folder, "d.bmp"), Path.Combine(Ui.ConfigHome, "Pictures", "e.bmp"), True)
@@ -68,6 +85,11 @@ Public Class PictureTests
                    Ui.F2.RadioButton1a.Checked = True
                    Ui.Push(Ui.F2.ReloadButton1)
                    Assert.Equal("1", Ui.F2.NumBox1.Text)
+                   File.WriteAllText(Path.Combine(Ui.ConfigHome, "Pictures", "bad.bmp"), "no picture")
+                   Ui.Answer(Sub() Ui.F2.ReloadButton1.PerformClick(), ok)
+                   File.Delete(Path.Combine(Ui.ConfigHome, "Pictures", "bad.bmp"))
+                   Assert.Equal(3, told.Count)
+                   Assert.Same(Cursors.Default, Ui.F2.Cursor)
 
                    Ui.F2.TabControl1.SelectedIndex = 1
                    Dim item = Ui.F2.ListView2.Items.Cast(Of ListViewItem)().First(Function(i) i.Text.EndsWith("b.png"))
@@ -114,6 +136,14 @@ Public Class PictureTests
                    Assert.Equal(0, Ui.Main.PictureBox1.Controls.GetChildIndex(first))
                    Ui.ClickOn(Ui.Item("MyPictBox1"))
                    Ui.F4.BringButtonB1.PerformClick()
+                   Assert.Equal(0, Ui.Main.PictureBox1.Controls.GetChildIndex(Ui.Item("MyPictBox1")))
+                   ' The RichText and Label pages, which show nothing yet, bring nothing to the front.
+                   Ui.ShowTab(Ui.F4.BringButtonD1)
+                   Ui.F4.BringButtonD1.PerformClick()
+                   Ui.F4.Close()
+                   Ui.ClickOn(Ui.Item("MyPictBox1"))
+                   Ui.ShowTab(Ui.F4.BringButtonC1)
+                   Ui.F4.BringButtonC1.PerformClick()
                    Assert.Equal(0, Ui.Main.PictureBox1.Controls.GetChildIndex(Ui.Item("MyPictBox1")))
 
                    Ui.Raise(first, "OnMouseEnter", EventArgs.Empty)
