@@ -63,10 +63,7 @@ Public Class PictureTests
 
                    ' A file of the format that is no picture, or an empty folder box, is told.
                    Dim told As New List(Of String)
-                   Dim ok = Sub(d As Form)
-                                told.Add(Ui.MessageText(d))
-                                Ui.Press(d, "OK")
-                            End Sub
+                   Dim ok = Ui.OkAnswer(told)
                    File.WriteAllText(Path.Combine(folder, "sub", "bad.png"), "no picture")
                    Ui.Answer(Sub() Ui.F2.ReloadButton2.PerformClick(), ok)
                    File.Delete(Path.Combine(folder, "sub", "bad.png"))

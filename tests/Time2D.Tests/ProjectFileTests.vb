@@ -112,10 +112,7 @@ Public Class ProjectFileTests
 
                    ' A file that another program holds is not written, and the program says so.
                    Dim told As New List(Of String)
-                   Dim ok = Sub(d As Form)
-                                told.Add(Ui.MessageText(d))
-                                Ui.Press(d, "OK")
-                            End Sub
+                   Dim ok = Ui.OkAnswer(told)
                    Using held As New FileStream(file, FileMode.Open, FileAccess.Read, FileShare.None)
                        Ui.Answer(Sub() Ui.Main.SaveToolStripMenuItem.PerformClick(), ok)
                        ' Save is pressed after the answer returns, so that the question whether to replace the file can be answered too.

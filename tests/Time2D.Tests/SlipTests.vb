@@ -107,12 +107,9 @@ Public Class SlipTests
                    ' Where a file stands in the way of the folder, the program says so.
                    Dim blocked = Ui.NewFile("plan.t2r")
                    File.WriteAllText(Path.Combine(Path.GetDirectoryName(blocked), "plan"), "")
-                   Dim told As String = ""
-                   Ui.Answer(Sub() Ui.Main.ExportToolStripMenuItem.PerformClick(), Ui.FileAnswer(blocked), Sub(d)
-                                                                                                              told = Ui.MessageText(d)
-                                                                                                              Ui.Press(d, "OK")
-                                                                                                          End Sub)
-                   Assert.Equal("An error occured while Time2D was writing data to a file.", told)
+                   Dim told As New List(Of String)
+                   Ui.Answer(Sub() Ui.Main.ExportToolStripMenuItem.PerformClick(), Ui.FileAnswer(blocked), Ui.OkAnswer(told))
+                   Assert.Equal({"An error occured while Time2D was writing data to a file."}, told)
                End Sub)
     End Sub
 

@@ -36,12 +36,9 @@ Public Class TimelineTests
                    doc.Root.Elements("LBox1").ElementAt(5).Element("Value").Value = "8"
                    doc.Save(file)
                    Ui.OpenProject(file)
-                   Dim told As String = ""
-                   Ui.Answer(Sub() Ui.Main.TimelineAddDateToolStripMenuItem.PerformClick(), Sub(d)
-                                                                                                 told = Ui.MessageText(d)
-                                                                                                 Ui.Press(d, "OK")
-                                                                                             End Sub)
-                   Assert.Equal("You have reached the maximum number of dates to add.", told)
+                   Dim told As New List(Of String)
+                   Ui.Answer(Sub() Ui.Main.TimelineAddDateToolStripMenuItem.PerformClick(), Ui.OkAnswer(told))
+                   Assert.Equal({"You have reached the maximum number of dates to add."}, told)
                    Assert.Equal(8, Ui.Main.ListView1.Items.Count)
                End Sub)
     End Sub

@@ -129,9 +129,12 @@ Public Module Ui
 
     Public ReadOnly Yes As Action(Of Form) = Sub(d) Press(d, "Yes")
 
-    ''' <summary>The text of a message box, which Mono paints itself.</summary>
-    Public Function MessageText(ByVal d As Form) As String
-        Return CStr(d.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(d))
+    ''' <summary>The answer to a message box: its text, which Mono paints itself, goes into told; then OK.</summary>
+    Public Function OkAnswer(ByVal told As List(Of String)) As Action(Of Form)
+        Return Sub(d)
+                   told.Add(CStr(d.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(d)))
+                   Press(d, "OK")
+               End Sub
     End Function
 
     ''' <summary>The answer to a file dialog: the path, then its Open or Save button.</summary>
