@@ -6,15 +6,11 @@ Partial Public Class Form1
 
     Public Function xGetFName2(ByVal f As String) As String
         '- Returns filename without extension
-        Dim y As String
-        y = System.IO.Path.GetFileNameWithoutExtension(f)
-        Return y
+        Return System.IO.Path.GetFileNameWithoutExtension(f)
     End Function
 
     Public Function xGetItsDirectory(ByVal f As String) As String
-        Dim tDir As String
-        tDir = System.IO.Path.GetDirectoryName(f)
-        Return tDir
+        Return System.IO.Path.GetDirectoryName(f)
     End Function
 
     Public Function xGetExt(ByVal f As String) As String
@@ -65,7 +61,7 @@ Partial Public Class Form1
                         .Formatting = Formatting.Indented
                         .WriteStartDocument()
                         .WriteStartElement("Time2D")
-                        Dim lv As New ListViewItem
+                        Dim lv As ListViewItem
                         Dim li As Integer
                         ' Each row must have at least 3 subitems. ListView2 rows need 26,
                         ' ListView3 rows 23 and ListView4 rows 15, otherwise the indexing throws

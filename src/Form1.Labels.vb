@@ -32,10 +32,9 @@ Partial Public Class Form1
 
     Public Sub dCreate1()
 
-        Dim CreateNum As Integer = dNum1
         ' ReDim takes an upper bound, so dNum1 = 5 gives slots 0 to 5. Only 0 to 4 get buttons,
         ' and the last slot stays Nothing.
-        ReDim MyDelButton1(CreateNum)
+        ReDim MyDelButton1(dNum1)
 
         For n As Integer = 0 To dNum1 - 1 Step 1 'create buttons
             Me.MyDelButton1(n) = New PictureBox
@@ -171,8 +170,7 @@ Partial Public Class Form1
 
     Public Sub tCreate()
 
-        Dim CreateNum As Integer = lNum
-        ReDim TextLabel(CreateNum)
+        ReDim TextLabel(lNum)
 
         For n As Integer = 0 To lNum - 1 Step 1
             Me.TextLabel(n) = New Label
@@ -188,7 +186,7 @@ Partial Public Class Form1
             Me.TextLabel(n).ForeColor = Me.Color5
             Me.TextLabel(n).Text = "Untitled"
             Me.TextLabel(n).AutoSize = False
-            Me.TextLabel(n).Size = CType(New Point(100, 20), Size)
+            Me.TextLabel(n).Size = New Size(100, 20)
             Me.TextLabel(n).TextAlign = System.Drawing.ContentAlignment.TopLeft
             Me.TextLabel(n).Parent = Me.PictureBox1
             Me.TextLabel(n).BackColor = Color.Transparent
@@ -371,10 +369,10 @@ Partial Public Class Form1
             ' The index box is emptied before the fields are filled and set to n only at the end.
             ' It therefore stays empty while the other Form4 fields change.
             Form4.IndexBoxC1.Text = ""
-            CType(Form4.WBoxC1, TextBox).Text = ListView3.Items(n).SubItems(0).Text
-            CType(Form4.HBoxC1, TextBox).Text = ListView3.Items(n).SubItems(1).Text
-            CType(Form4.XBoxC1, TextBox).Text = ListView3.Items(n).SubItems(2).Text
-            CType(Form4.YBoxC1, TextBox).Text = ListView3.Items(n).SubItems(3).Text
+            Form4.WBoxC1.Text = ListView3.Items(n).SubItems(0).Text
+            Form4.HBoxC1.Text = ListView3.Items(n).SubItems(1).Text
+            Form4.XBoxC1.Text = ListView3.Items(n).SubItems(2).Text
+            Form4.YBoxC1.Text = ListView3.Items(n).SubItems(3).Text
             ' "0" in columns 4, 5 and 6 means not set. It maps to the first font entry, Color5 and
             ' size entry 3.
             If ListView3.Items(n).SubItems(4).Text = "0" Then
@@ -423,7 +421,7 @@ Partial Public Class Form1
             Else
                 Form4.CheckBoxS1.Checked = False
             End If
-            CType(Form4.TextBoxC1, TextBox).Text = ListView3.Items(n).SubItems(11).Text
+            Form4.TextBoxC1.Text = ListView3.Items(n).SubItems(11).Text
             Form4.IndexBoxC1.Text = CStr(n)
             Tab1Enabled()
         Catch ex As Exception

@@ -235,56 +235,46 @@ Partial Public Class Form1
         ' RichTextBox and TextBox both derive from TextBoxBase but not from each other, so at most
         ' one of these two branches runs.
         If TypeOf Me.ActiveControl Is RichTextBox Then
-            Dim textboxsender As RichTextBox = DirectCast(Me.ActiveControl, RichTextBox)
-            textboxsender.Cut()
+            DirectCast(Me.ActiveControl, RichTextBox).Cut()
         End If
         If TypeOf Me.ActiveControl Is TextBox Then
-            Dim textboxsender As TextBox = DirectCast(Me.ActiveControl, TextBox)
-            textboxsender.Cut()
+            DirectCast(Me.ActiveControl, TextBox).Cut()
         End If
     End Sub
 
     Private Sub CopyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem.Click
         If TypeOf Me.ActiveControl Is RichTextBox Then
-            Dim textboxsender As RichTextBox = DirectCast(Me.ActiveControl, RichTextBox)
-            textboxsender.Copy()
+            DirectCast(Me.ActiveControl, RichTextBox).Copy()
         End If
         If TypeOf Me.ActiveControl Is TextBox Then
-            Dim textboxsender As TextBox = DirectCast(Me.ActiveControl, TextBox)
-            textboxsender.Copy()
+            DirectCast(Me.ActiveControl, TextBox).Copy()
         End If
     End Sub
 
     Private Sub PasteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem.Click
         If TypeOf Me.ActiveControl Is RichTextBox Then
-            Dim textboxsender As RichTextBox = DirectCast(Me.ActiveControl, RichTextBox)
-            textboxsender.Paste()
+            DirectCast(Me.ActiveControl, RichTextBox).Paste()
         End If
         If TypeOf Me.ActiveControl Is TextBox Then
-            Dim textboxsender As TextBox = DirectCast(Me.ActiveControl, TextBox)
-            textboxsender.Paste()
+            DirectCast(Me.ActiveControl, TextBox).Paste()
         End If
     End Sub
 
     Private Sub SelectAllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectAllToolStripMenuItem.Click
         If TypeOf Me.ActiveControl Is RichTextBox Then
-            Dim textboxsender As RichTextBox = DirectCast(Me.ActiveControl, RichTextBox)
-            textboxsender.SelectAll()
+            DirectCast(Me.ActiveControl, RichTextBox).SelectAll()
         End If
         If TypeOf Me.ActiveControl Is TextBox Then
-            Dim textboxsender As TextBox = DirectCast(Me.ActiveControl, TextBox)
-            textboxsender.SelectAll()
+            DirectCast(Me.ActiveControl, TextBox).SelectAll()
         End If
     End Sub
 
     Private Sub UndoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UndoToolStripMenuItem.Click
         If TypeOf Me.ActiveControl Is RichTextBox Then
-            Dim textboxsender As RichTextBox = DirectCast(Me.ActiveControl, RichTextBox)
-            textboxsender.Undo()
+            DirectCast(Me.ActiveControl, RichTextBox).Undo()
         End If
         If TypeOf Me.ActiveControl Is TextBox Then
-            Dim textboxsender As TextBox = DirectCast(Me.ActiveControl, TextBox)
-            textboxsender.Undo()
+            DirectCast(Me.ActiveControl, TextBox).Undo()
         End If
     End Sub
 
@@ -293,8 +283,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub RedoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RedoToolStripMenuItem.Click
         If TypeOf Me.ActiveControl Is RichTextBox Then
-            Dim textboxsender As RichTextBox = DirectCast(Me.ActiveControl, RichTextBox)
-            textboxsender.Redo()
+            DirectCast(Me.ActiveControl, RichTextBox).Redo()
         End If
     End Sub
 
@@ -303,43 +292,37 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub CutToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CutToolStripMenuItem1.Click
         If TypeOf Me.ActiveControl Is RichTextBox Then
-            Dim textboxsender As RichTextBox = DirectCast(Me.ActiveControl, RichTextBox)
-            textboxsender.Cut()
+            DirectCast(Me.ActiveControl, RichTextBox).Cut()
         End If
     End Sub
 
     Private Sub CopyToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem1.Click
         If TypeOf Me.ActiveControl Is RichTextBox Then
-            Dim textboxsender As RichTextBox = DirectCast(Me.ActiveControl, RichTextBox)
-            textboxsender.Copy()
+            DirectCast(Me.ActiveControl, RichTextBox).Copy()
         End If
     End Sub
 
     Private Sub PasteToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem1.Click
         If TypeOf Me.ActiveControl Is RichTextBox Then
-            Dim textboxsender As RichTextBox = DirectCast(Me.ActiveControl, RichTextBox)
-            textboxsender.Paste()
+            DirectCast(Me.ActiveControl, RichTextBox).Paste()
         End If
     End Sub
 
     Private Sub SelectAllToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectAllToolStripMenuItem1.Click
         If TypeOf Me.ActiveControl Is RichTextBox Then
-            Dim textboxsender As RichTextBox = DirectCast(Me.ActiveControl, RichTextBox)
-            textboxsender.SelectAll()
+            DirectCast(Me.ActiveControl, RichTextBox).SelectAll()
         End If
     End Sub
 
     Private Sub UndoToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UndoToolStripMenuItem1.Click
         If TypeOf Me.ActiveControl Is RichTextBox Then
-            Dim textboxsender As RichTextBox = DirectCast(Me.ActiveControl, RichTextBox)
-            textboxsender.Undo()
+            DirectCast(Me.ActiveControl, RichTextBox).Undo()
         End If
     End Sub
 
     Private Sub RedoToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RedoToolStripMenuItem1.Click
         If TypeOf Me.ActiveControl Is RichTextBox Then
-            Dim textboxsender As RichTextBox = DirectCast(Me.ActiveControl, RichTextBox)
-            textboxsender.Redo()
+            DirectCast(Me.ActiveControl, RichTextBox).Redo()
         End If
     End Sub
 

@@ -15,7 +15,6 @@ Partial Public Class Form1
     ''' ends in the Catch block.
     ''' </summary>
     Private Sub OpenToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem1.Click
-        Dim sFName As String
         Dim fDialog As OpenFileDialog
         Dim iTemp As Integer
 
@@ -62,11 +61,10 @@ Partial Public Class Form1
 
         ' set002 is used as the starting folder only when it names an existing directory.
         ' Otherwise the dialog starts on the Desktop.
-        sFName = set002
-        If Directory.Exists(sFName) = False Then
+        If Directory.Exists(set002) = False Then
             fDialog.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
         Else
-            fDialog.InitialDirectory = sFName
+            fDialog.InitialDirectory = set002
         End If
 
         ' Cancel skips the whole load and only resets the cursor.

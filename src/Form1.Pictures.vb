@@ -16,14 +16,12 @@ Partial Public Class Form1
         End If
 
         Dim FD As New OpenFileDialog()
-        Dim pData1 As String
         FD.Filter = "Image Files (bmp, jpg, png, tif)" & "|*.bmp;*.jpg; *.jpeg; *.png; *.tif; *.tiff"
 
-        pData1 = set002
-        If System.IO.Directory.Exists(pData1) = False Then
+        If System.IO.Directory.Exists(set002) = False Then
             FD.InitialDirectory = System.Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
         Else
-            FD.InitialDirectory = pData1
+            FD.InitialDirectory = set002
         End If
 
         If FD.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
@@ -146,11 +144,10 @@ Partial Public Class Form1
     End Sub
 
     Public Sub pCreate()
-        Dim L1 As Integer = bNum
-        ' ReDim with L1 gives L1 + 1 slots. Only 0 to L1 - 1 are filled, and the last slot stays
-        ' Nothing.
-        ReDim MyPictBox(L1)
-        For i = 0 To L1 - 1
+        ' ReDim with bNum gives bNum + 1 slots. Only 0 to bNum - 1 are filled, and the last slot
+        ' stays Nothing.
+        ReDim MyPictBox(bNum)
+        For i = 0 To bNum - 1
             MyPictBox(i) = New PictureBox
             MyPictBox(i).Visible = False
             ' The mouse handlers recover the index from this name by stripping "MyPictBox".
@@ -173,9 +170,7 @@ Partial Public Class Form1
         Dim bm1 As Bitmap
         Dim w, h As Integer
         If Not System.IO.File.Exists(f) Then
-            Dim myMsg As String
-            myMsg = "The selected picture cannot be found."
-            MsgBox(myMsg)
+            MsgBox("The selected picture cannot be found.")
             Exit Sub
         End If
         ' The picture is fitted to 192 x 144 by Rescale before it is framed.
@@ -223,9 +218,7 @@ Partial Public Class Form1
         Dim bm1 As Bitmap
         Dim w, h As Integer
         If Not System.IO.File.Exists(f) Then
-            Dim myMsg As String
-            myMsg = "The selected picture cannot be found."
-            MsgBox(myMsg)
+            MsgBox("The selected picture cannot be found.")
             Exit Sub
         End If
         w = 192 : h = 144
@@ -425,8 +418,6 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub MyPictBox_MouseLeave(ByVal sender As Object, ByVal e As EventArgs)
         Try
-            Dim i As Integer
-            i = Replace(CType(sender, PictureBox).Name, "MyPictBox", "")
             Me.Cursor = Cursors.Default
         Catch ex As Exception
 

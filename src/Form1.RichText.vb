@@ -155,12 +155,11 @@ Partial Public Class Form1
             AddHandler MyRText(i).MouseMove, AddressOf MyRText_MouseMove
             AddHandler MyRText(i).TextChanged, AddressOf MyRText_TextChanged
             AddHandler MyRText(i).SelectionChanged, AddressOf MyRText_SelectionChanged
-            Dim fnt6 As New Font("Microsoft Sans Serif", 10, FontStyle.Regular)
-            MyRText(i).Font = fnt6
+            MyRText(i).Font = New Font("Microsoft Sans Serif", 10, FontStyle.Regular)
             MyRText(i).MaxLength = 32767
             MyRText(i).Text = ""
             ' 200x120 matches the default width and height that rAdd writes to the list.
-            MyRText(i).Size = New Point(200, 120)
+            MyRText(i).Size = New Size(200, 120)
             MyRText(i).Parent = PictureBox1
             PictureBox1.Controls.Add(MyRText(i))
         Next
@@ -300,7 +299,6 @@ Partial Public Class Form1
     End Sub
     Private Sub MyRText_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            Dim c As Integer = Replace(DirectCast(sender, RichTextBox).Name, "MyRichText", "") 'MAKE NO SPACE AFTER COMMA!
             Me.Cursor = Cursors.Default
         Catch ex As Exception
         End Try

@@ -28,7 +28,7 @@ Partial Public Class Form1
                     'write the main group (Time2D)
                     .WriteStartElement("Time2D")
 
-                    Dim LView As New ListViewItem
+                    Dim LView As ListViewItem
                     'LView1 records start
                     For Each LView In ListView1.Items
                         .WriteStartElement("LView1")
@@ -195,7 +195,7 @@ Partial Public Class Form1
                     'write the main group (Time2D)
                     .WriteStartElement("Time2D")
 
-                    Dim LView As New ListViewItem
+                    Dim LView As ListViewItem
                     'LView1 records start
                     For Each LView In ListView1.Items
                         .WriteStartElement("LView1")

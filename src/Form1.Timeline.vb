@@ -205,7 +205,7 @@ Partial Public Class Form1
     End Sub
 
     Public Sub xCreate()
-        Dim a, b, aDaysInMonth, d, e, f, i As Integer
+        Dim b, aDaysInMonth, d, e, f, i As Integer
         Dim mMonth, mYear, mDay As Integer
 
         ' xTimeline makes tNum labels, one for each row, so there are at most tNum rows.
@@ -371,18 +371,15 @@ Partial Public Class Form1
         End If
 
         If Bool1 Then
-            Dim bTest1 As Integer
-
             C = ListView1.Items.Count - 1
             ListView1.Items.RemoveAt(C)
             MyLabel(C).Visible = False
 
             'Decide whether to shrink the pictureboxes and timeline
-            bTest1 = C
             Dim bTest2 As Integer = Me.Width - 16
-            If (30 + (bTest1 * tWidth)) > bTest2 Then 'shrink if possible
-                Me.PictureBox1.Width = 30 + (bTest1 * tWidth)
-                Me.PictureBox2.Width = 30 + (bTest1 * tWidth)
+            If (30 + (C * tWidth)) > bTest2 Then 'shrink if possible
+                Me.PictureBox1.Width = 30 + (C * tWidth)
+                Me.PictureBox2.Width = 30 + (C * tWidth)
             Else 'stop at original size
                 Me.PictureBox1.Width = Me.Width - 16
                 Me.PictureBox2.Width = Me.Width - 16

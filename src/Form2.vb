@@ -6,9 +6,7 @@ Public Class Form2
 
 #Region "Load Form"
     Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim mytitle As String
-        mytitle = "Media Browser"
-        If mytitle = "" Then Text = Form1.AppTitle Else Text = mytitle
+        Text = "Media Browser"
         ListView1.Width = TabControl1.Width - 28
         ListView1.Height = TabControl1.Height - 194
         ListView2.Width = TabControl1.Width - 28

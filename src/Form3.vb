@@ -2,8 +2,7 @@ Public Class Form3
 
     Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '-------Make sure form title is shown correctly
-        Dim xTitle As String = ""
-        If xTitle = "" Then Me.Text = Form1.AppTitle Else Me.Text = xTitle
+        Me.Text = Form1.AppTitle
         TopMost = True
         ' Form3Box1 reads "1" while the dialog is open and "0" after it closes.
         Form1.Form3Box1.Text = "1"

@@ -23,13 +23,7 @@ Partial Public Class Form4
     ''' </summary>
     Private Sub Form4_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         QuitToolStripMenuItem.Enabled = False
-        Dim AppTitle As String = "Properties"
-        Select Case AppTitle
-            Case ""
-                Me.Text = Form1.AppTitle
-            Case Else
-                Me.Text = AppTitle
-        End Select
+        Me.Text = "Properties"
         ' The main window reads "1" here as open; the closing handler writes "0".
         Form1.Form4Box1.Text = "1"
         Dim fonts As InstalledFontCollection = New InstalledFontCollection()

@@ -81,7 +81,7 @@ Partial Public Class Form4
     Private Sub WBoxB1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles WBoxB1.KeyDown 'Change the width of a particular picture.
         If e.KeyCode = Keys.Enter Then
             Try
-                Dim FilePath, Value As String
+                Dim FilePath As String
                 Dim iScale, pY, pX As Integer
                 Dim Index As Integer
                 FilePath = PathBoxB1.Text
@@ -97,7 +97,7 @@ Partial Public Class Form4
                 If IO.File.Exists(FilePath) = False Then MsgBox("The selected file cannot be found.") : Exit Sub  'Check if file exists.
 
                 If CheckBox1.Checked = True Then 'If the check box is checked, then edit the value of widht and proportionally scale the Heigt. Otherwise, Keep the old Height size.
-                    Dim X1, Y1, X2, Y2, ScaleH As Integer
+                    Dim X1, Y1, X2, ScaleH As Integer
                     X1 = WoBoxB1.Text
                     Y1 = HoBoxB1.Text
                     X2 = WBoxB1.Text
@@ -133,7 +133,7 @@ Partial Public Class Form4
     Private Sub HBoxB1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles HBoxB1.KeyDown 'Change the Height of a particular picture.
         If e.KeyCode = Keys.Enter Then
             Try
-                Dim FilePath, Value As String
+                Dim FilePath As String
                 Dim iScale, pY, pX As Integer
                 Dim Index As Integer
                 FilePath = PathBoxB1.Text
@@ -147,7 +147,7 @@ Partial Public Class Form4
                 If IO.File.Exists(FilePath) = False Then MsgBox("The selected file cannot be found.") : Exit Sub  'Check if file exists.
 
                 If CheckBox1.Checked = True Then 'If the check box is checked, then edit the Height and proportionally scale the Width. Otherwise, Keep the old Width size.
-                    Dim X1, Y1, X2, Y2, ScaleW As Integer
+                    Dim X1, Y1, Y2, ScaleW As Integer
                     X1 = WoBoxB1.Text
                     Y1 = HoBoxB1.Text
                     Y2 = HBoxB1.Text
@@ -378,7 +378,7 @@ Partial Public Class Form4
                 If CInt(gSizeBox1.Text) > 200 Then
                     MsgBox("Please set it to a value smaller than or equal to 200.") : Exit Sub
                 End If
-                Dim FilePath, Value As String
+                Dim FilePath As String
                 Dim iScale, pY, pX As Integer
                 Dim Index As Integer
                 FilePath = PathBoxB1.Text
@@ -394,7 +394,7 @@ Partial Public Class Form4
                 ' In proportional mode a scale change also recomputes the width from the current
                 ' height, overwriting the width box.
                 If CheckBox1.Checked = True Then 'If the check box is checked, then keep the Height and proportionally scale the Width. Otherwise, Keep the old Width size.
-                    Dim X1, Y1, X2, Y2, ScaleW As Integer
+                    Dim X1, Y1, Y2, ScaleW As Integer
                     X1 = WoBoxB1.Text
                     Y1 = HoBoxB1.Text
                     Y2 = HBoxB1.Text

@@ -545,12 +545,10 @@ Partial Public Class Preferences1
 
     Private Sub ShowButton1_Click(sender As System.Object, e As System.EventArgs) Handles ShowButton1.Click
 
-        Dim xPath1 As String = SystemPath1.Text
-
         Try
             ' SystemPath1 ends in "\", so GetDirectoryName returns the folder itself. "...\App\"
             ' becomes "...\App" and Explorer opens that folder.
-            System.Diagnostics.Process.Start("explorer.exe", System.IO.Path.GetDirectoryName(xPath1))
+            System.Diagnostics.Process.Start("explorer.exe", System.IO.Path.GetDirectoryName(SystemPath1.Text))
 
         Catch ex As System.IO.FileNotFoundException
 
