@@ -210,125 +210,125 @@ Partial Public Class Form1
 
         ' 65537 means that no blank row has been found yet. The loop does not stop early, so the
         ' last blank row wins.
-        Dim CellCount As Integer = 65537
+        Dim RowIndex As Integer = 65537
 
         For n As Integer = 0 To ListView3.Items.Count - 1
             If ListView3.Items(n).SubItems(0).Text = "" Then
-                CellCount = n
+                RowIndex = n
 
             End If
         Next
 
         ' A new row gets 23 columns, the item text plus 22 subitems. Its index is the next label
         ' index, so row n drives TextLabel(n).
-        If CellCount = 65537 Then
+        If RowIndex = 65537 Then
             ' Width 100 and height 20 match the size tCreate gives each label. Column 11 holds the
             ' text.
-            Dim copyitem As ListViewItem = ListView3.Items.Add("100")
-            copyitem.SubItems.Add("20")
-            copyitem.SubItems.Add("10")
-            copyitem.SubItems.Add("10")
-            copyitem.SubItems.Add("0")
-            copyitem.SubItems.Add("0")
-            copyitem.SubItems.Add("0")
-            copyitem.SubItems.Add("0")
-            copyitem.SubItems.Add("0")
-            copyitem.SubItems.Add("0")
-            copyitem.SubItems.Add("0")
-            copyitem.SubItems.Add("Untitled")
-            copyitem.SubItems.Add("0")
-            copyitem.SubItems.Add("0")
-            copyitem.SubItems.Add("0")
-            copyitem.SubItems.Add("0")
-            copyitem.SubItems.Add("0")
-            copyitem.SubItems.Add("0")
-            copyitem.SubItems.Add("0")
-            copyitem.SubItems.Add("0")
-            copyitem.SubItems.Add("0")
-            copyitem.SubItems.Add("0")
-            copyitem.SubItems.Add("0")
-            copyitem = Nothing
-            CellCount = ListView3.Items.Count - 1
+            Dim NewItem As ListViewItem = ListView3.Items.Add("100")
+            NewItem.SubItems.Add("20")
+            NewItem.SubItems.Add("10")
+            NewItem.SubItems.Add("10")
+            NewItem.SubItems.Add("0")
+            NewItem.SubItems.Add("0")
+            NewItem.SubItems.Add("0")
+            NewItem.SubItems.Add("0")
+            NewItem.SubItems.Add("0")
+            NewItem.SubItems.Add("0")
+            NewItem.SubItems.Add("0")
+            NewItem.SubItems.Add("Untitled")
+            NewItem.SubItems.Add("0")
+            NewItem.SubItems.Add("0")
+            NewItem.SubItems.Add("0")
+            NewItem.SubItems.Add("0")
+            NewItem.SubItems.Add("0")
+            NewItem.SubItems.Add("0")
+            NewItem.SubItems.Add("0")
+            NewItem.SubItems.Add("0")
+            NewItem.SubItems.Add("0")
+            NewItem.SubItems.Add("0")
+            NewItem.SubItems.Add("0")
+            NewItem = Nothing
+            RowIndex = ListView3.Items.Count - 1
         Else
-            ListView3.Items(CellCount).SubItems(0).Text = "100"
-            ListView3.Items(CellCount).SubItems(1).Text = "20"
-            ListView3.Items(CellCount).SubItems(2).Text = "10"
-            ListView3.Items(CellCount).SubItems(3).Text = "10"
-            ListView3.Items(CellCount).SubItems(4).Text = "0"
-            ListView3.Items(CellCount).SubItems(5).Text = "0"
-            ListView3.Items(CellCount).SubItems(6).Text = "0"
-            ListView3.Items(CellCount).SubItems(7).Text = "0"
-            ListView3.Items(CellCount).SubItems(8).Text = "0"
-            ListView3.Items(CellCount).SubItems(9).Text = "0"
-            ListView3.Items(CellCount).SubItems(10).Text = "0"
-            ListView3.Items(CellCount).SubItems(11).Text = "Untitled"
-            ListView3.Items(CellCount).SubItems(12).Text = "0"
-            ListView3.Items(CellCount).SubItems(13).Text = "0"
-            ListView3.Items(CellCount).SubItems(14).Text = "0"
-            ListView3.Items(CellCount).SubItems(15).Text = "0"
-            ListView3.Items(CellCount).SubItems(16).Text = "0"
-            ListView3.Items(CellCount).SubItems(17).Text = "0"
-            ListView3.Items(CellCount).SubItems(18).Text = "0"
-            ListView3.Items(CellCount).SubItems(19).Text = "0"
-            ListView3.Items(CellCount).SubItems(20).Text = "0"
-            ListView3.Items(CellCount).SubItems(21).Text = "0"
-            ListView3.Items(CellCount).SubItems(22).Text = "0"
+            ListView3.Items(RowIndex).SubItems(0).Text = "100"
+            ListView3.Items(RowIndex).SubItems(1).Text = "20"
+            ListView3.Items(RowIndex).SubItems(2).Text = "10"
+            ListView3.Items(RowIndex).SubItems(3).Text = "10"
+            ListView3.Items(RowIndex).SubItems(4).Text = "0"
+            ListView3.Items(RowIndex).SubItems(5).Text = "0"
+            ListView3.Items(RowIndex).SubItems(6).Text = "0"
+            ListView3.Items(RowIndex).SubItems(7).Text = "0"
+            ListView3.Items(RowIndex).SubItems(8).Text = "0"
+            ListView3.Items(RowIndex).SubItems(9).Text = "0"
+            ListView3.Items(RowIndex).SubItems(10).Text = "0"
+            ListView3.Items(RowIndex).SubItems(11).Text = "Untitled"
+            ListView3.Items(RowIndex).SubItems(12).Text = "0"
+            ListView3.Items(RowIndex).SubItems(13).Text = "0"
+            ListView3.Items(RowIndex).SubItems(14).Text = "0"
+            ListView3.Items(RowIndex).SubItems(15).Text = "0"
+            ListView3.Items(RowIndex).SubItems(16).Text = "0"
+            ListView3.Items(RowIndex).SubItems(17).Text = "0"
+            ListView3.Items(RowIndex).SubItems(18).Text = "0"
+            ListView3.Items(RowIndex).SubItems(19).Text = "0"
+            ListView3.Items(RowIndex).SubItems(20).Text = "0"
+            ListView3.Items(RowIndex).SubItems(21).Text = "0"
+            ListView3.Items(RowIndex).SubItems(22).Text = "0"
         End If
-        TextLabel(CellCount).Visible = True
+        TextLabel(RowIndex).Visible = True
         ' The position ignores columns 2 and 3 and steps 1 px per index. For example, row 3 lands
         ' at (23, 23), so new labels do not sit exactly on top of each other.
-        TextLabel(CellCount).Location = New Point(10 + CellCount + 10, 10 + CellCount + 10)
+        TextLabel(RowIndex).Location = New Point(10 + RowIndex + 10, 10 + RowIndex + 10)
     End Sub
     ''' <summary>
     ''' Each style flag must be exactly "1" or "0". Any other mix, such as "", falls through to
     ''' Regular.
     ''' </summary>
     Public Sub TextLabelLoad(ByVal n As Integer, ByVal w As Integer, ByVal h As Integer, ByVal x As Integer, ByVal y As Integer, ByVal Font0 As String, ByVal tSize As Integer, ByVal b As String, ByVal i As String, ByVal u As String, ByVal s As String, ByVal t As String, ByVal c As Color)
-        Dim TictureFont As Font
+        Dim LabelFont As Font
         If b = "1" And i = "1" And u = "1" And s = "1" Then
-            TictureFont = New Font(Font0, tSize, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline Or FontStyle.Strikeout)
+            LabelFont = New Font(Font0, tSize, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline Or FontStyle.Strikeout)
         ElseIf b = "1" And i = "1" And u = "1" And s = "0" Then
-            TictureFont = New Font(Font0, tSize, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline)
+            LabelFont = New Font(Font0, tSize, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline)
         ElseIf b = "1" And i = "1" And u = "0" And s = "1" Then
-            TictureFont = New Font(Font0, tSize, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Strikeout)
+            LabelFont = New Font(Font0, tSize, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Strikeout)
         ElseIf b = "1" And i = "1" And u = "0" And s = "0" Then
-            TictureFont = New Font(Font0, tSize, FontStyle.Bold Or FontStyle.Italic)
+            LabelFont = New Font(Font0, tSize, FontStyle.Bold Or FontStyle.Italic)
 
         ElseIf b = "1" And i = "0" And u = "1" And s = "1" Then
-            TictureFont = New Font(Font0, tSize, FontStyle.Bold Or FontStyle.Underline Or FontStyle.Strikeout)
+            LabelFont = New Font(Font0, tSize, FontStyle.Bold Or FontStyle.Underline Or FontStyle.Strikeout)
         ElseIf b = "1" And i = "0" And u = "1" And s = "0" Then
-            TictureFont = New Font(Font0, tSize, FontStyle.Bold Or FontStyle.Underline)
+            LabelFont = New Font(Font0, tSize, FontStyle.Bold Or FontStyle.Underline)
         ElseIf b = "1" And i = "0" And u = "0" And s = "1" Then
-            TictureFont = New Font(Font0, tSize, FontStyle.Bold Or FontStyle.Strikeout)
+            LabelFont = New Font(Font0, tSize, FontStyle.Bold Or FontStyle.Strikeout)
         ElseIf b = "1" And i = "0" And u = "0" And s = "0" Then
-            TictureFont = New Font(Font0, tSize, FontStyle.Bold)
+            LabelFont = New Font(Font0, tSize, FontStyle.Bold)
 
         ElseIf b = "0" And i = "1" And u = "1" And s = "1" Then
-            TictureFont = New Font(Font0, tSize, FontStyle.Italic Or FontStyle.Underline Or FontStyle.Strikeout)
+            LabelFont = New Font(Font0, tSize, FontStyle.Italic Or FontStyle.Underline Or FontStyle.Strikeout)
         ElseIf b = "0" And i = "1" And u = "1" And s = "0" Then
-            TictureFont = New Font(Font0, tSize, FontStyle.Italic Or FontStyle.Underline)
+            LabelFont = New Font(Font0, tSize, FontStyle.Italic Or FontStyle.Underline)
         ElseIf b = "0" And i = "1" And u = "0" And s = "1" Then
-            TictureFont = New Font(Font0, tSize, FontStyle.Italic Or FontStyle.Strikeout)
+            LabelFont = New Font(Font0, tSize, FontStyle.Italic Or FontStyle.Strikeout)
         ElseIf b = "0" And i = "1" And u = "0" And s = "0" Then
-            TictureFont = New Font(Font0, tSize, FontStyle.Italic)
+            LabelFont = New Font(Font0, tSize, FontStyle.Italic)
 
         ElseIf b = "0" And i = "0" And u = "1" And s = "1" Then
-            TictureFont = New Font(Font0, tSize, FontStyle.Underline Or FontStyle.Strikeout)
+            LabelFont = New Font(Font0, tSize, FontStyle.Underline Or FontStyle.Strikeout)
         ElseIf b = "0" And i = "0" And u = "1" And s = "0" Then
-            TictureFont = New Font(Font0, tSize, FontStyle.Underline)
+            LabelFont = New Font(Font0, tSize, FontStyle.Underline)
         ElseIf b = "0" And i = "0" And u = "0" And s = "1" Then
-            TictureFont = New Font(Font0, tSize, FontStyle.Strikeout)
+            LabelFont = New Font(Font0, tSize, FontStyle.Strikeout)
         ElseIf b = "0" And i = "0" And u = "0" And s = "0" Then
-            TictureFont = New Font(Font0, tSize, FontStyle.Regular)
+            LabelFont = New Font(Font0, tSize, FontStyle.Regular)
         Else
-            TictureFont = New Font(Font0, tSize, FontStyle.Regular)
+            LabelFont = New Font(Font0, tSize, FontStyle.Regular)
         End If
 
 
         Me.TextLabel(n).Width = w
         Me.TextLabel(n).Height = h
         Me.TextLabel(n).Location = New Point(x, y)
-        Me.TextLabel(n).Font = TictureFont
+        Me.TextLabel(n).Font = LabelFont
         Me.TextLabel(n).Text = t
         Me.TextLabel(n).ForeColor = c
         Me.TextLabel(n).Visible = True
@@ -341,9 +341,9 @@ Partial Public Class Form1
         Try
             Dim n As Integer
             Dim bold As String
-            Dim iTalic As String
-            Dim uNderline As String
-            Dim sTrikeOut As String
+            Dim italic As String
+            Dim underline As String
+            Dim strikeOut As String
 
             ' The label index is parsed from its name "TextLabel" & n, set in tCreate.
             n = CInt(Replace(CType(sender, Label).Name, "TextLabel", ""))
@@ -380,14 +380,14 @@ Partial Public Class Form1
             Else
                 Form4.ComboBox1.Text = ListView3.Items(n).SubItems(4).Text
             End If
-            Dim mBackColor As String = ListView3.Items(n).SubItems(5).Text
+            Dim mForeColor As String = ListView3.Items(n).SubItems(5).Text
             If ListView3.Items(n).SubItems(5).Text = "0" Then
                 Form4.ColorButton4a.BackColor = Color5
                 Form4.ColorButton4b.BackColor = Color5
                 ' The colour text uses the same "r,g,b" form that NthField parses back.
                 Form4.RGBBoxC4.Text = Color5.R.ToString & "," & Color5.G.ToString & "," & Color5.B.ToString
             Else
-                Dim mmColor As Color = Color.FromArgb(CInt(NthField(mBackColor, ",", 1)), CInt(NthField(mBackColor, ",", 2)), CInt(NthField(mBackColor, ",", 3)))
+                Dim mmColor As Color = Color.FromArgb(CInt(NthField(mForeColor, ",", 1)), CInt(NthField(mForeColor, ",", 2)), CInt(NthField(mForeColor, ",", 3)))
                 Form4.ColorButton4a.BackColor = mmColor
                 Form4.ColorButton4b.BackColor = mmColor
                 Form4.RGBBoxC4.Text = mmColor.R.ToString & "," & mmColor.G.ToString & "," & mmColor.B.ToString
@@ -398,25 +398,25 @@ Partial Public Class Form1
                 Form4.ComboBox2.Text = ListView3.Items(n).SubItems(6).Text
             End If
             bold = ListView3.Items(n).SubItems(7).Text
-            iTalic = ListView3.Items(n).SubItems(8).Text
-            uNderline = ListView3.Items(n).SubItems(9).Text
-            sTrikeOut = ListView3.Items(n).SubItems(10).Text
+            italic = ListView3.Items(n).SubItems(8).Text
+            underline = ListView3.Items(n).SubItems(9).Text
+            strikeOut = ListView3.Items(n).SubItems(10).Text
             If bold = "1" Then
                 Form4.CheckBoxB1.Checked = True
             Else
                 Form4.CheckBoxB1.Checked = False
             End If
-            If iTalic = "1" Then
+            If italic = "1" Then
                 Form4.CheckBoxI1.Checked = True
             Else
                 Form4.CheckBoxI1.Checked = False
             End If
-            If uNderline = "1" Then
+            If underline = "1" Then
                 Form4.CheckBoxU1.Checked = True
             Else
                 Form4.CheckBoxU1.Checked = False
             End If
-            If sTrikeOut = "1" Then
+            If strikeOut = "1" Then
                 Form4.CheckBoxS1.Checked = True
             Else
                 Form4.CheckBoxS1.Checked = False

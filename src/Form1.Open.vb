@@ -39,8 +39,8 @@ Partial Public Class Form1
         Dim ListItems4 As ListViewItem
         Dim x As Integer
 
-        Dim fName, fType1, fType2, tFont3, fType4 As String
-        Dim rNewX, rNewY, rNewW, rNewH, rNewD As String
+        Dim sRText, ColorText1, ColorText2, ColorText3, ColorText4 As String
+        Dim rNewW, rNewH, rNewX, rNewY, rNewRtf As String
         Dim tFSize3 As Integer
         Dim tColor3 As Color
 
@@ -289,11 +289,11 @@ Partial Public Class Form1
                     ' For LView4 the Width element goes in the item text, Height in column 1, XPos
                     ' in column 2, YPos in column 3 and RText in column 4. The rich text rebuild
                     ' passes columns 0 to 4 in that order.
-                    fName = Replace(Replace(Replace(Replace(Replace(xNode.SelectSingleNode("Width").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'")
-                    sWidth = Replace(Replace(Replace(Replace(Replace(xNode.SelectSingleNode("Height").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'")
-                    sHeight = Replace(Replace(Replace(Replace(Replace(xNode.SelectSingleNode("XPos").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'")
-                    sXPos = Replace(Replace(Replace(Replace(Replace(xNode.SelectSingleNode("YPos").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'")
-                    sYPos = Replace(Replace(Replace(Replace(Replace(xNode.SelectSingleNode("RText").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'")
+                    sWidth = Replace(Replace(Replace(Replace(Replace(xNode.SelectSingleNode("Width").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'")
+                    sHeight = Replace(Replace(Replace(Replace(Replace(xNode.SelectSingleNode("Height").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'")
+                    sXPos = Replace(Replace(Replace(Replace(Replace(xNode.SelectSingleNode("XPos").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'")
+                    sYPos = Replace(Replace(Replace(Replace(Replace(xNode.SelectSingleNode("YPos").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'")
+                    sRText = Replace(Replace(Replace(Replace(Replace(xNode.SelectSingleNode("RText").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'")
                     sTX1 = Replace(Replace(Replace(Replace(Replace(xNode.SelectSingleNode("X1").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'")
                     sTX2 = Replace(Replace(Replace(Replace(Replace(xNode.SelectSingleNode("X2").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'")
                     sTX3 = Replace(Replace(Replace(Replace(Replace(xNode.SelectSingleNode("X3").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'")
@@ -305,13 +305,13 @@ Partial Public Class Form1
                     sTX9 = Replace(Replace(Replace(Replace(Replace(xNode.SelectSingleNode("X9").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'")
                     sTX10 = Replace(Replace(Replace(Replace(Replace(xNode.SelectSingleNode("X10").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'")
 
-                    ListItems4 = ListView4.Items.Add(fName)
+                    ListItems4 = ListView4.Items.Add(sWidth)
                     ListItems4.ImageIndex = 0
 
-                    ListItems4.SubItems.Add(sWidth)
                     ListItems4.SubItems.Add(sHeight)
                     ListItems4.SubItems.Add(sXPos)
                     ListItems4.SubItems.Add(sYPos)
+                    ListItems4.SubItems.Add(sRText)
                     ListItems4.SubItems.Add(sTX1)
                     ListItems4.SubItems.Add(sTX2)
                     ListItems4.SubItems.Add(sTX3)
@@ -343,24 +343,24 @@ Partial Public Class Form1
                 eStart = False
 
                 'Color1
-                fType1 = CStr(ListBox1.Items(1))
+                ColorText1 = CStr(ListBox1.Items(1))
                 ' Each colour entry holds three comma-separated fields used as red, green and
                 ' blue. For example, "255,128,0" gives R 255, G 128, B 0. Color.FromArgb throws
                 ' for any component outside 0 to 255, and CInt throws for non-numeric text. Either
                 ' error ends the load in the Catch block.
-                Color1 = Color.FromArgb(CInt(NthField(fType1, ",", 1)), CInt(NthField(fType1, ",", 2)), CInt(NthField(fType1, ",", 3)))
+                Color1 = Color.FromArgb(CInt(NthField(ColorText1, ",", 1)), CInt(NthField(ColorText1, ",", 2)), CInt(NthField(ColorText1, ",", 3)))
 
                 'Color2
-                fType2 = CStr(ListBox1.Items(2))
-                Color2 = Color.FromArgb(CInt(NthField(fType2, ",", 1)), CInt(NthField(fType2, ",", 2)), CInt(NthField(fType2, ",", 3)))
+                ColorText2 = CStr(ListBox1.Items(2))
+                Color2 = Color.FromArgb(CInt(NthField(ColorText2, ",", 1)), CInt(NthField(ColorText2, ",", 2)), CInt(NthField(ColorText2, ",", 3)))
 
                 'Color3
-                tFont3 = CStr(ListBox1.Items(3))
-                Color3 = Color.FromArgb(CInt(NthField(tFont3, ",", 1)), CInt(NthField(tFont3, ",", 2)), CInt(NthField(tFont3, ",", 3)))
+                ColorText3 = CStr(ListBox1.Items(3))
+                Color3 = Color.FromArgb(CInt(NthField(ColorText3, ",", 1)), CInt(NthField(ColorText3, ",", 2)), CInt(NthField(ColorText3, ",", 3)))
 
                 'pColor2
-                fType4 = CStr(ListBox1.Items(4))
-                pColor2 = Color.FromArgb(CInt(NthField(fType4, ",", 1)), CInt(NthField(fType4, ",", 2)), CInt(NthField(fType4, ",", 3)))
+                ColorText4 = CStr(ListBox1.Items(4))
+                pColor2 = Color.FromArgb(CInt(NthField(ColorText4, ",", 1)), CInt(NthField(ColorText4, ",", 2)), CInt(NthField(ColorText4, ",", 3)))
 
                 'other variables
                 tNum = CInt(ListBox1.Items(5))      'timeline item counter
@@ -377,15 +377,15 @@ Partial Public Class Form1
 
                 lNum = CInt(ListBox1.Items(11))     'line counter
 
-                fType1 = CStr(ListBox1.Items(12))
+                ColorText1 = CStr(ListBox1.Items(12))
                 'Color4
-                Color4 = Color.FromArgb(CInt(NthField(fType1, ",", 1)), CInt(NthField(fType1, ",", 2)), CInt(NthField(fType1, ",", 3)))
-                fType2 = CStr(ListBox1.Items(13))
+                Color4 = Color.FromArgb(CInt(NthField(ColorText1, ",", 1)), CInt(NthField(ColorText1, ",", 2)), CInt(NthField(ColorText1, ",", 3)))
+                ColorText2 = CStr(ListBox1.Items(13))
                 'Color5
-                Color5 = Color.FromArgb(CInt(NthField(fType2, ",", 1)), CInt(NthField(fType2, ",", 2)), CInt(NthField(fType2, ",", 3)))
-                fType1 = CStr(ListBox1.Items(14))
+                Color5 = Color.FromArgb(CInt(NthField(ColorText2, ",", 1)), CInt(NthField(ColorText2, ",", 2)), CInt(NthField(ColorText2, ",", 3)))
+                ColorText1 = CStr(ListBox1.Items(14))
                 'Color6
-                Color6 = Color.FromArgb(CInt(NthField(fType1, ",", 1)), CInt(NthField(fType1, ",", 2)), CInt(NthField(fType1, ",", 3)))
+                Color6 = Color.FromArgb(CInt(NthField(ColorText1, ",", 1)), CInt(NthField(ColorText1, ",", 2)), CInt(NthField(ColorText1, ",", 3)))
 
                 eStart = True
 
@@ -454,14 +454,14 @@ Partial Public Class Form1
                 For x = 0 To ListView2.Items.Count - 1
                     ' Columns 2, 3, 6, 10 and 11 hold XPos, YPos, Path, Lof and LSize as filled
                     ' above. EditPict2 receives them in that order, together with the row index.
-                    Dim sWidth2 = ListView2.Items(x).SubItems(2).Text
-                    Dim sHeight2 = ListView2.Items(x).SubItems(3).Text
+                    Dim sXPos2 = ListView2.Items(x).SubItems(2).Text
+                    Dim sYPos2 = ListView2.Items(x).SubItems(3).Text
                     Dim sPath2 = ListView2.Items(x).SubItems(6).Text
 
-                    Dim sPX1 = ListView2.Items(x).SubItems(10).Text
-                    Dim sPX2 = ListView2.Items(x).SubItems(11).Text
+                    Dim sLOf2 = ListView2.Items(x).SubItems(10).Text
+                    Dim sLSize2 = ListView2.Items(x).SubItems(11).Text
 
-                    EditPict2(x, sWidth2, sHeight2, sPath2, sPX1, sPX2)
+                    EditPict2(x, sXPos2, sYPos2, sPath2, sLOf2, sLSize2)
                 Next
 
                 'Recreate text
@@ -507,13 +507,13 @@ Partial Public Class Form1
                 For x = 0 To ListView4.Items.Count - 1
                     ' The values are columns 0 to 4 of each ListView4 row, which hold the file's
                     ' Width, Height, XPos, YPos and RText elements in that order.
-                    rNewX = ListView4.Items(x).SubItems(0).Text
-                    rNewY = ListView4.Items(x).SubItems(1).Text
-                    rNewW = ListView4.Items(x).SubItems(2).Text
-                    rNewH = ListView4.Items(x).SubItems(3).Text
-                    rNewD = ListView4.Items(x).SubItems(4).Text
+                    rNewW = ListView4.Items(x).SubItems(0).Text
+                    rNewH = ListView4.Items(x).SubItems(1).Text
+                    rNewX = ListView4.Items(x).SubItems(2).Text
+                    rNewY = ListView4.Items(x).SubItems(3).Text
+                    rNewRtf = ListView4.Items(x).SubItems(4).Text
 
-                    RichTextFieldLoad(x, rNewX, rNewY, rNewW, rNewH, rNewD)
+                    RichTextFieldLoad(x, rNewW, rNewH, rNewX, rNewY, rNewRtf)
                 Next
 
                 Me.Cursor = Cursors.Default

@@ -57,8 +57,8 @@ Partial Public Class Form1
                 Dim h As Integer = bm1.Height
                 Dim X1 As Integer = 0
                 Dim Y1 As Integer = 0
-                Dim Von3 As String = ""
-                Dim VSzie3 As String = ""
+                Dim oWidth3 As String = ""
+                Dim oHeight3 As String = ""
                 ' 65537 marks that no free row exists. A row whose path column is empty is reused,
                 ' and since the loop never stops early, the last such row wins.
                 Dim mCounter As Integer = 65537
@@ -76,8 +76,8 @@ Partial Public Class Form1
                     lvwItem2.SubItems.Add(h)
                     lvwItem2.SubItems.Add(X1)
                     lvwItem2.SubItems.Add(Y1)
-                    lvwItem2.SubItems.Add(Von3)
-                    lvwItem2.SubItems.Add(VSzie3)
+                    lvwItem2.SubItems.Add(oWidth3)
+                    lvwItem2.SubItems.Add(oHeight3)
                     lvwItem2.SubItems.Add(pFile)
                     lvwItem2.SubItems.Add(bSize)
                     lvwItem2.SubItems.Add("0")
@@ -106,8 +106,8 @@ Partial Public Class Form1
                     ListView2.Items(mCounter).SubItems(1).Text = h
                     ListView2.Items(mCounter).SubItems(2).Text = X1
                     ListView2.Items(mCounter).SubItems(3).Text = Y1
-                    ListView2.Items(mCounter).SubItems(4).Text = Von3
-                    ListView2.Items(mCounter).SubItems(5).Text = VSzie3
+                    ListView2.Items(mCounter).SubItems(4).Text = oWidth3
+                    ListView2.Items(mCounter).SubItems(5).Text = oHeight3
                     ListView2.Items(mCounter).SubItems(6).Text = pFile
                     ListView2.Items(mCounter).SubItems(7).Text = bSize
                     ListView2.Items(mCounter).SubItems(8).Text = "0"
@@ -209,10 +209,10 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' This works like EditPict, but places the box at x, y and stores Von in column 10. Columns 2
-    ''' and 3 are not written here.
+    ''' This works like EditPict, but places the box at x, y and stores LineOn in column 10.
+    ''' Columns 2 and 3 are not written here.
     ''' </summary>
-    Public Sub EditPict2(k As Integer, x As Integer, y As Integer, f As String, Von As String, VSzie As String)
+    Public Sub EditPict2(k As Integer, x As Integer, y As Integer, f As String, LineOn As String, LineSize As String)
 
         Dim LoadPix As Image
         Dim bm1 As Bitmap
@@ -243,7 +243,7 @@ Partial Public Class Form1
 
         ListView2.Items(k).SubItems(4).Text = bm1.Width
         ListView2.Items(k).SubItems(5).Text = bm1.Height
-        ListView2.Items(k).SubItems(10).Text = Von
+        ListView2.Items(k).SubItems(10).Text = LineOn
         bm1.Dispose()
 
         MyPictBox(k).BringToFront()
@@ -276,13 +276,13 @@ Partial Public Class Form1
 
     Private Sub MyPictBox_MouseClick(ByVal sender As Object, ByVal e As EventArgs)
         Try
-            Dim iI2 As Integer
+            Dim PictIndex As Integer
             Dim FPath As String
             ' The index is parsed back out of the control name set in pCreate, so that name and
             ' the ListView2 row order must stay in step. PictBox1 keeps it as the current
             ' selection for the bring-to-front menu items.
-            iI2 = Replace(CType(sender, PictureBox).Name, "MyPictBox", "")
-            PictBox1.Text = iI2
+            PictIndex = Replace(CType(sender, PictureBox).Name, "MyPictBox", "")
+            PictBox1.Text = PictIndex
             If Form4Box1.Text <> "1" Then
                 Form4.Show()
                 ' A saved position is used only when both left and top are set. Otherwise the
@@ -306,20 +306,20 @@ Partial Public Class Form1
             ' The index box stays empty while the fields are filled and is set last, so it holds
             ' this picture's index only once every field has its values.
             Form4.IndexBoxB1.Text = ""
-            Form4.PathBoxB1.Text = ListView2.Items(iI2).SubItems(6).Text
-            Form4.WBoxB1.Text = ListView2.Items(iI2).SubItems(0).Text
-            Form4.HBoxB1.Text = ListView2.Items(iI2).SubItems(1).Text
-            Form4.XBoxB1.Text = ListView2.Items(iI2).SubItems(2).Text
-            Form4.YBoxB1.Text = ListView2.Items(iI2).SubItems(3).Text
-            Form4.WoBoxB1.Text = ListView2.Items(iI2).SubItems(4).Text
-            Form4.HoBoxB1.Text = ListView2.Items(iI2).SubItems(5).Text
-            Form4.VSizBox1.Text = ListView2.Items(iI2).SubItems(11).Text
+            Form4.PathBoxB1.Text = ListView2.Items(PictIndex).SubItems(6).Text
+            Form4.WBoxB1.Text = ListView2.Items(PictIndex).SubItems(0).Text
+            Form4.HBoxB1.Text = ListView2.Items(PictIndex).SubItems(1).Text
+            Form4.XBoxB1.Text = ListView2.Items(PictIndex).SubItems(2).Text
+            Form4.YBoxB1.Text = ListView2.Items(PictIndex).SubItems(3).Text
+            Form4.WoBoxB1.Text = ListView2.Items(PictIndex).SubItems(4).Text
+            Form4.HoBoxB1.Text = ListView2.Items(PictIndex).SubItems(5).Text
+            Form4.VSizBox1.Text = ListView2.Items(PictIndex).SubItems(11).Text
 
             Dim myColor1 As Color
             Dim myColor2 As Color
             ' When both colour columns are "0", the global colours and bSize are shown. Otherwise
             ' each of these columns holds "R,G,B".
-            If ListView2.Items(iI2).SubItems(8).Text = "0" And ListView2.Items(iI2).SubItems(9).Text = "0" Then
+            If ListView2.Items(PictIndex).SubItems(8).Text = "0" And ListView2.Items(PictIndex).SubItems(9).Text = "0" Then
                 Form4.ColorButton1a.BackColor = pColor2
                 Form4.ColorButton1b.BackColor = pColor2
                 Form4.RGBBoxC1.Text = pColor2.R.ToString & "," & pColor2.G.ToString & "," & pColor2.B.ToString
@@ -328,11 +328,11 @@ Partial Public Class Form1
                 Form4.RGBBoxC2.Text = Color1.R.ToString & "," & Color1.G.ToString & "," & Color1.B.ToString
                 Form4.gSizeBox1.Text = bSize
             Else
-                Form4.gSizeBox1.Text = ListView2.Items(iI2).SubItems(7).Text
+                Form4.gSizeBox1.Text = ListView2.Items(PictIndex).SubItems(7).Text
                 Dim xBorderSize1 As Integer = CInt(Form4.gSizeBox1.Text)
 
 
-                Dim Str1 As String = ListView2.Items(iI2).SubItems(8).Text
+                Dim Str1 As String = ListView2.Items(PictIndex).SubItems(8).Text
                 ' FromArgb with three values gives an opaque colour and throws if a part is
                 ' outside 0 to 255. The catch then clears the selection.
                 myColor1 = Drawing.Color.FromArgb(NthField(Str1, ",", 1), NthField(Str1, ",", 2), NthField(Str1, ",", 3))
@@ -340,7 +340,7 @@ Partial Public Class Form1
                 Form4.ColorButton1b.BackColor = myColor1
                 Form4.RGBBoxC1.Text = myColor1.R.ToString & "," & myColor1.G.ToString & "," & myColor1.B.ToString
 
-                Dim Str2 As String = ListView2.Items(iI2).SubItems(9).Text
+                Dim Str2 As String = ListView2.Items(PictIndex).SubItems(9).Text
                 myColor2 = Drawing.Color.FromArgb(NthField(Str2, ",", 1), NthField(Str2, ",", 2), NthField(Str2, ",", 3))
                 Form4.ColorButton2a.BackColor = myColor2
                 Form4.ColorButton2b.BackColor = myColor2
@@ -348,30 +348,30 @@ Partial Public Class Form1
             End If
 
             Dim myColorF As Color
-            Dim myColorSF As String = ListView2.Items(iI2).SubItems(12).Text
+            Dim myColorSF As String = ListView2.Items(PictIndex).SubItems(12).Text
             Form4.RGBBoxC3.Text = myColorSF
             myColorF = Drawing.Color.FromArgb(NthField(myColorSF, ",", 1), NthField(myColorSF, ",", 2), NthField(myColorSF, ",", 3))
             Form4.ColorButton3a.BackColor = myColorF
             Form4.ColorButton3b.BackColor = myColorF
 
-            Dim CheckB3 As String
-            CheckB3 = ListView2.Items(iI2).SubItems(10).Text
-            If CheckB3 = "1" Then
+            Dim LineOn As String
+            LineOn = ListView2.Items(PictIndex).SubItems(10).Text
+            If LineOn = "1" Then
                 Form4.CheckBox2.Checked = True
             Else
                 Form4.CheckBox2.Checked = False
             End If
 
-            Dim xZ1 As String
-            xZ1 = ListView2.Items(iI2).SubItems(15).Text
+            Dim Notes As String
+            Notes = ListView2.Items(PictIndex).SubItems(15).Text
             ' An empty string and "0" both count as no caption.
-            If xZ1 = "" Or xZ1 = "0" Then
+            If Notes = "" Or Notes = "0" Then
                 Form4.TextBoxB1.Text = ""
             Else
-                Form4.TextBoxB1.Text = xZ1
+                Form4.TextBoxB1.Text = Notes
             End If
 
-            FPath = ListView2.Items(iI2).SubItems(6).Text
+            FPath = ListView2.Items(PictIndex).SubItems(6).Text
             If System.IO.File.Exists(FPath) Then
 
                 Dim Pix3 As Image = Image.FromFile(FPath)
@@ -390,7 +390,7 @@ Partial Public Class Form1
 
                 Form4.PictureBoxB1.Image = Nothing
             End If
-            Form4.IndexBoxB1.Text = iI2
+            Form4.IndexBoxB1.Text = PictIndex
             Tab0Enabled()
 
         Catch ex As Exception
@@ -402,10 +402,10 @@ Partial Public Class Form1
 
     Private Sub MyPictBox_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
         Try
-            Dim iI2 As Integer
-            iI2 = Replace(CType(sender, PictureBox).Name, "MyPictBox", "")
-            MyDelButton1(iI2).Visible = True
-            MyDelButton1(iI2).BringToFront()
+            Dim PictIndex As Integer
+            PictIndex = Replace(CType(sender, PictureBox).Name, "MyPictBox", "")
+            MyDelButton1(PictIndex).Visible = True
+            MyDelButton1(PictIndex).BringToFront()
             Me.Cursor = Cursors.Hand
         Catch ex As Exception
 
@@ -433,29 +433,29 @@ Partial Public Class Form1
             Try
 
 
-                Dim iI2 As Integer
+                Dim PictIndex As Integer
                 Dim SingXpos, SingYpos As Integer
-                iI2 = Replace(CType(sender, PictureBox).Name, "MyPictBox", "")
+                PictIndex = Replace(CType(sender, PictureBox).Name, "MyPictBox", "")
 
                 ' e is relative to the box, which moves with the cursor, so the offset from
                 ' PanStartPoint stays the same through the drag.
                 SingXpos = e.X - PanStartPoint.X
                 SingYpos = e.Y - PanStartPoint.Y
 
-                MyPictBox(iI2).Location = New Point(MyPictBox(iI2).Left + SingXpos, MyPictBox(iI2).Top + SingYpos)
+                MyPictBox(PictIndex).Location = New Point(MyPictBox(PictIndex).Left + SingXpos, MyPictBox(PictIndex).Top + SingYpos)
 
                 ' A negative position still moves the box, but it skips the delete button, the
                 ' stored X and Y, and the refresh below. The row therefore keeps the last position
                 ' that was not negative.
-                If MyPictBox(iI2).Location.X < 0 Or MyPictBox(iI2).Location.Y < 0 Then Exit Sub
+                If MyPictBox(PictIndex).Location.X < 0 Or MyPictBox(PictIndex).Location.Y < 0 Then Exit Sub
                 ' The delete button sits 20 px up and to the left of the box.
-                MyDelButton1(iI2).Location = New Point(MyPictBox(iI2).Location.X - 20, MyPictBox(iI2).Location.Y - 20)
-                ListView2.Items(iI2).SubItems(2).Text = MyPictBox(iI2).Location.X
-                ListView2.Items(iI2).SubItems(3).Text = MyPictBox(iI2).Location.Y
+                MyDelButton1(PictIndex).Location = New Point(MyPictBox(PictIndex).Location.X - 20, MyPictBox(PictIndex).Location.Y - 20)
+                ListView2.Items(PictIndex).SubItems(2).Text = MyPictBox(PictIndex).Location.X
+                ListView2.Items(PictIndex).SubItems(3).Text = MyPictBox(PictIndex).Location.Y
                 ' The Form4 fields follow the drag only while Form4Box1 is "1".
                 If Form4Box1.Text = "1" Then
-                    Form4.XBoxB1.Text = MyPictBox(iI2).Location.X
-                    Form4.YBoxB1.Text = MyPictBox(iI2).Location.Y
+                    Form4.XBoxB1.Text = MyPictBox(PictIndex).Location.X
+                    Form4.YBoxB1.Text = MyPictBox(PictIndex).Location.Y
                 End If
 
             Catch ex As Exception
@@ -475,20 +475,20 @@ Partial Public Class Form1
 
     Private Sub PictureBring2FrontToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBring2FrontToolStripMenuItem.Click
         Try
-            Dim chichek1 As Integer
+            Dim PictIndex As Integer
             ' An empty or non-numeric PictBox1 makes this conversion throw, and the click is
             ' ignored.
-            chichek1 = PictBox1.Text
-            MyPictBox(chichek1).BringToFront()
+            PictIndex = PictBox1.Text
+            MyPictBox(PictIndex).BringToFront()
         Catch ex As Exception
         End Try
     End Sub
 
     Private Sub cPictureBring2FrontToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cPictureBring2FrontToolStripMenuItem.Click
         Try
-            Dim chichek1 As Integer
-            chichek1 = PictBox1.Text
-            MyPictBox(chichek1).BringToFront()
+            Dim PictIndex As Integer
+            PictIndex = PictBox1.Text
+            MyPictBox(PictIndex).BringToFront()
         Catch ex As Exception
         End Try
     End Sub

@@ -299,7 +299,7 @@ Partial Public Class Form1
         ' The newest row is always the last one, and its index is also the index of its label, so
         ' the list must never hold more than tNum rows.
         Dim I As Integer = Me.ListView1.Items.Count - 1 'set
-        Dim bTest2 As Integer
+        Dim InnerWidth As Integer
 
         'retrieve dates to be displayed
         Select Case Me.PeriodBox1.Text
@@ -317,11 +317,11 @@ Partial Public Class Form1
         End Select
 
         'Decide whether to stretch the pictureboxes in the non-visible part
-        bTest2 = Me.Width - 16
+        InnerWidth = Me.Width - 16
         ' The width takes in the newest label. With tWidth 100 and I = 12 that is 1330, so
         ' both boxes grow past the form's inner width (Width - 16) and can scroll while staying
         ' aligned.
-        If (30 + ((I + 1) * tWidth)) > bTest2 Then
+        If (30 + ((I + 1) * tWidth)) > InnerWidth Then
             Me.PictureBox1.Width = 30 + ((I + 1) * tWidth)
             Me.PictureBox2.Width = 30 + ((I + 1) * tWidth)
             cWidth = 30 + ((I + 1) * tWidth)
@@ -376,8 +376,8 @@ Partial Public Class Form1
             MyLabel(C).Visible = False
 
             'Decide whether to shrink the pictureboxes and timeline
-            Dim bTest2 As Integer = Me.Width - 16
-            If (30 + (C * tWidth)) > bTest2 Then 'shrink if possible
+            Dim InnerWidth As Integer = Me.Width - 16
+            If (30 + (C * tWidth)) > InnerWidth Then 'shrink if possible
                 Me.PictureBox1.Width = 30 + (C * tWidth)
                 Me.PictureBox2.Width = 30 + (C * tWidth)
             Else 'stop at original size

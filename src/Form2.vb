@@ -506,10 +506,10 @@ Public Class Form2
             Dim firstFile As String, i As Integer
             Dim myPicture As System.Drawing.Bitmap
             Dim myImage As System.Drawing.Bitmap
-            Dim myWidth As Integer, myaWidth As Integer
-            Dim myHeight As Integer, myaHeight As Integer
-            Dim bfilModTxt As String, bModTxt As String
-            Dim bfilVisible As Integer
+            Dim myWidth As Integer, myXPos As Integer
+            Dim myHeight As Integer, myYPos As Integer
+            Dim oWidthTxt As String, oHeightTxt As String
+            Dim FreeRow As Integer
 
             Try
                 'Récupère le nom du fichier sélectionné
@@ -521,17 +521,17 @@ Public Class Form2
                 End If
 
                 'Rejet de la saisie s'il existe déjà un fichier au même nom
-                Dim filePic As Integer
-                filePic = 0
+                Dim SameNameCount As Integer
+                SameNameCount = 0
                 ' Only the file name is compared, so the same name in two folders counts as a
                 ' duplicate. Example: a path ending in \trip\a.jpg clashes with one ending in
                 ' \home\a.jpg.
                 For i = 0 To Form1.ListView2.Items.Count - 1
                     If xGetFName1(Form1.ListView2.Items(i).SubItems(6).Text) = xGetFName1(firstFile) Then
-                        filePic = filePic + 1
+                        SameNameCount = SameNameCount + 1
                     End If
                 Next
-                If filePic >= 1 Then
+                If SameNameCount >= 1 Then
                     MsgBox("There already exists an image with the same file name.")
                     Exit Sub
                 End If
@@ -546,33 +546,33 @@ Public Class Form2
                 myWidth = myImage.Width
                 myHeight = myImage.Height
                 myImage.Dispose()
-                myaWidth = 50
-                myaHeight = 50
-                bfilModTxt = ""
-                bModTxt = ""
+                myXPos = 50
+                myYPos = 50
+                oWidthTxt = ""
+                oHeightTxt = ""
                 'Cherche si une valeur de points nulle existe
-                bfilVisible = 65537
-                ' bfilVisible starts at 65537 as a "no free row" marker. The loop leaves it at the
+                FreeRow = 65537
+                ' FreeRow starts at 65537 as a "no free row" marker. The loop leaves it at the
                 ' last row whose path column (index 6) is empty, so a later empty row wins over an
                 ' earlier one.
                 For i = 0 To Form1.ListView2.Items.Count - 1
                     If Form1.ListView2.Items(i).SubItems(6).Text = "" Then
-                        bfilVisible = i
+                        FreeRow = i
                     End If
                 Next
                 ' With no empty row, a new 26-column row is appended; otherwise that row is
                 ' overwritten in place. Both branches must write the same values in the same
                 ' column order: 0 width, 1 height, 2 and 3 fixed at 50, 6 the full path, 7 bSize,
                 ' 10 "1", 11 vSize, 12 set018, the rest "0" or empty.
-                If bfilVisible = 65537 _
+                If FreeRow = 65537 _
                         Then
                     'Et insère l'information dans la liste
                     With Form1.ListView2.Items.Add(myWidth)
                         .SubItems.Add(myHeight)
-                        .SubItems.Add(myaWidth)
-                        .SubItems.Add(myaHeight)
-                        .SubItems.Add(bfilModTxt)
-                        .SubItems.Add(bModTxt)
+                        .SubItems.Add(myXPos)
+                        .SubItems.Add(myYPos)
+                        .SubItems.Add(oWidthTxt)
+                        .SubItems.Add(oHeightTxt)
                         .SubItems.Add(firstFile)
                         .SubItems.Add(Form1.bSize)
                         .SubItems.Add("0")
@@ -596,39 +596,39 @@ Public Class Form2
                     End With
                     ' EditPict gets the index of the row just written, which after an append is
                     ' the last row.
-                    bfilVisible = Form1.ListView2.Items.Count - 1
+                    FreeRow = Form1.ListView2.Items.Count - 1
                 Else
                     'Et insère l'information dans la liste
-                    Form1.ListView2.Items(bfilVisible).SubItems(0).Text = myWidth
-                    Form1.ListView2.Items(bfilVisible).SubItems(1).Text = myHeight
-                    Form1.ListView2.Items(bfilVisible).SubItems(2).Text = myaWidth
-                    Form1.ListView2.Items(bfilVisible).SubItems(3).Text = myaHeight
-                    Form1.ListView2.Items(bfilVisible).SubItems(4).Text = bfilModTxt
-                    Form1.ListView2.Items(bfilVisible).SubItems(5).Text = bModTxt
-                    Form1.ListView2.Items(bfilVisible).SubItems(6).Text = firstFile
-                    Form1.ListView2.Items(bfilVisible).SubItems(7).Text = Form1.bSize
-                    Form1.ListView2.Items(bfilVisible).SubItems(8).Text = "0"
-                    Form1.ListView2.Items(bfilVisible).SubItems(9).Text = "0"
-                    Form1.ListView2.Items(bfilVisible).SubItems(10).Text = "1"
-                    Form1.ListView2.Items(bfilVisible).SubItems(11).Text = Form1.vSize
-                    Form1.ListView2.Items(bfilVisible).SubItems(12).Text = B02_Read.set018
-                    Form1.ListView2.Items(bfilVisible).SubItems(13).Text = "0"
-                    Form1.ListView2.Items(bfilVisible).SubItems(14).Text = "0"
-                    Form1.ListView2.Items(bfilVisible).SubItems(15).Text = "0"
-                    Form1.ListView2.Items(bfilVisible).SubItems(16).Text = "0"
-                    Form1.ListView2.Items(bfilVisible).SubItems(17).Text = "0"
-                    Form1.ListView2.Items(bfilVisible).SubItems(18).Text = "0"
-                    Form1.ListView2.Items(bfilVisible).SubItems(19).Text = "0"
-                    Form1.ListView2.Items(bfilVisible).SubItems(20).Text = "0"
-                    Form1.ListView2.Items(bfilVisible).SubItems(21).Text = "0"
-                    Form1.ListView2.Items(bfilVisible).SubItems(22).Text = "0"
-                    Form1.ListView2.Items(bfilVisible).SubItems(23).Text = "0"
-                    Form1.ListView2.Items(bfilVisible).SubItems(24).Text = "0"
-                    Form1.ListView2.Items(bfilVisible).SubItems(25).Text = "0"
+                    Form1.ListView2.Items(FreeRow).SubItems(0).Text = myWidth
+                    Form1.ListView2.Items(FreeRow).SubItems(1).Text = myHeight
+                    Form1.ListView2.Items(FreeRow).SubItems(2).Text = myXPos
+                    Form1.ListView2.Items(FreeRow).SubItems(3).Text = myYPos
+                    Form1.ListView2.Items(FreeRow).SubItems(4).Text = oWidthTxt
+                    Form1.ListView2.Items(FreeRow).SubItems(5).Text = oHeightTxt
+                    Form1.ListView2.Items(FreeRow).SubItems(6).Text = firstFile
+                    Form1.ListView2.Items(FreeRow).SubItems(7).Text = Form1.bSize
+                    Form1.ListView2.Items(FreeRow).SubItems(8).Text = "0"
+                    Form1.ListView2.Items(FreeRow).SubItems(9).Text = "0"
+                    Form1.ListView2.Items(FreeRow).SubItems(10).Text = "1"
+                    Form1.ListView2.Items(FreeRow).SubItems(11).Text = Form1.vSize
+                    Form1.ListView2.Items(FreeRow).SubItems(12).Text = B02_Read.set018
+                    Form1.ListView2.Items(FreeRow).SubItems(13).Text = "0"
+                    Form1.ListView2.Items(FreeRow).SubItems(14).Text = "0"
+                    Form1.ListView2.Items(FreeRow).SubItems(15).Text = "0"
+                    Form1.ListView2.Items(FreeRow).SubItems(16).Text = "0"
+                    Form1.ListView2.Items(FreeRow).SubItems(17).Text = "0"
+                    Form1.ListView2.Items(FreeRow).SubItems(18).Text = "0"
+                    Form1.ListView2.Items(FreeRow).SubItems(19).Text = "0"
+                    Form1.ListView2.Items(FreeRow).SubItems(20).Text = "0"
+                    Form1.ListView2.Items(FreeRow).SubItems(21).Text = "0"
+                    Form1.ListView2.Items(FreeRow).SubItems(22).Text = "0"
+                    Form1.ListView2.Items(FreeRow).SubItems(23).Text = "0"
+                    Form1.ListView2.Items(FreeRow).SubItems(24).Text = "0"
+                    Form1.ListView2.Items(FreeRow).SubItems(25).Text = "0"
                 End If
 
                 'MàJ l'animation
-                Form1.EditPict(firstFile, bfilVisible)
+                Form1.EditPict(firstFile, FreeRow)
             Catch ex As Exception
                 MsgBox("An error has occured.")
             End Try
@@ -651,10 +651,10 @@ Public Class Form2
             Dim firstFile As String, i As Integer
             Dim myPicture As System.Drawing.Bitmap
             Dim myImage As System.Drawing.Bitmap
-            Dim myWidth As Integer, myaWidth As Integer
-            Dim myHeight As Integer, myaHeight As Integer
-            Dim bfilModTxt As String, bModTxt As String
-            Dim bfilVisible As Integer
+            Dim myWidth As Integer, myXPos As Integer
+            Dim myHeight As Integer, myYPos As Integer
+            Dim oWidthTxt As String, oHeightTxt As String
+            Dim FreeRow As Integer
 
             Try
                 'Récupère le nom du fichier sélectionné
@@ -666,14 +666,14 @@ Public Class Form2
                 End If
 
                 'Rejet de la saisie s'il existe déjà un fichier au même nom
-                Dim filePic As Integer
-                filePic = 0
+                Dim SameNameCount As Integer
+                SameNameCount = 0
                 For i = 0 To Form1.ListView2.Items.Count - 1
                     If xGetFName1(Form1.ListView2.Items(i).SubItems(6).Text) = xGetFName1(firstFile) Then
-                        filePic = filePic + 1
+                        SameNameCount = SameNameCount + 1
                     End If
                 Next
-                If filePic >= 1 Then
+                If SameNameCount >= 1 Then
                     MsgBox("There already exists an image with the same file name.")
                     Exit Sub
                 End If
@@ -685,26 +685,26 @@ Public Class Form2
                 myWidth = myImage.Width
                 myHeight = myImage.Height
                 myImage.Dispose()
-                myaWidth = 50
-                myaHeight = 50
-                bfilModTxt = ""
-                bModTxt = ""
+                myXPos = 50
+                myYPos = 50
+                oWidthTxt = ""
+                oHeightTxt = ""
                 'Cherche si une valeur de points nulle existe
-                bfilVisible = 65537
+                FreeRow = 65537
                 For i = 0 To Form1.ListView2.Items.Count - 1
                     If Form1.ListView2.Items(i).SubItems(6).Text = "" Then
-                        bfilVisible = i
+                        FreeRow = i
                     End If
                 Next
                 ' Same append-or-overwrite rule and column order as in ListView1_DoubleClick.
-                If bfilVisible = 65537 Then
+                If FreeRow = 65537 Then
                     'Et insère l'information dans la liste
                     With Form1.ListView2.Items.Add(myWidth)
                         .SubItems.Add(myHeight)
-                        .SubItems.Add(myaWidth)
-                        .SubItems.Add(myaHeight)
-                        .SubItems.Add(bfilModTxt)
-                        .SubItems.Add(bModTxt)
+                        .SubItems.Add(myXPos)
+                        .SubItems.Add(myYPos)
+                        .SubItems.Add(oWidthTxt)
+                        .SubItems.Add(oHeightTxt)
                         .SubItems.Add(firstFile)
                         .SubItems.Add(Form1.bSize)
                         .SubItems.Add("0")
@@ -726,39 +726,39 @@ Public Class Form2
                         .SubItems.Add("0")
                         .SubItems.Add("0")
                     End With
-                    bfilVisible = Form1.ListView2.Items.Count - 1
+                    FreeRow = Form1.ListView2.Items.Count - 1
                 Else
                     'Et insère l'information dans la liste
-                    Form1.ListView2.Items(bfilVisible).SubItems(0).Text = myWidth
-                    Form1.ListView2.Items(bfilVisible).SubItems(1).Text = myHeight
-                    Form1.ListView2.Items(bfilVisible).SubItems(2).Text = myaWidth
-                    Form1.ListView2.Items(bfilVisible).SubItems(3).Text = myaHeight
-                    Form1.ListView2.Items(bfilVisible).SubItems(4).Text = bfilModTxt
-                    Form1.ListView2.Items(bfilVisible).SubItems(5).Text = bModTxt
-                    Form1.ListView2.Items(bfilVisible).SubItems(6).Text = firstFile
-                    Form1.ListView2.Items(bfilVisible).SubItems(7).Text = Form1.bSize
-                    Form1.ListView2.Items(bfilVisible).SubItems(8).Text = "0"
-                    Form1.ListView2.Items(bfilVisible).SubItems(9).Text = "0"
-                    Form1.ListView2.Items(bfilVisible).SubItems(10).Text = "1"
-                    Form1.ListView2.Items(bfilVisible).SubItems(11).Text = Form1.vSize
-                    Form1.ListView2.Items(bfilVisible).SubItems(12).Text = B02_Read.set018
-                    Form1.ListView2.Items(bfilVisible).SubItems(13).Text = "0"
-                    Form1.ListView2.Items(bfilVisible).SubItems(14).Text = "0"
-                    Form1.ListView2.Items(bfilVisible).SubItems(15).Text = "0"
-                    Form1.ListView2.Items(bfilVisible).SubItems(16).Text = "0"
-                    Form1.ListView2.Items(bfilVisible).SubItems(17).Text = "0"
-                    Form1.ListView2.Items(bfilVisible).SubItems(18).Text = "0"
-                    Form1.ListView2.Items(bfilVisible).SubItems(19).Text = "0"
-                    Form1.ListView2.Items(bfilVisible).SubItems(20).Text = "0"
-                    Form1.ListView2.Items(bfilVisible).SubItems(21).Text = "0"
-                    Form1.ListView2.Items(bfilVisible).SubItems(22).Text = "0"
-                    Form1.ListView2.Items(bfilVisible).SubItems(23).Text = "0"
-                    Form1.ListView2.Items(bfilVisible).SubItems(24).Text = "0"
-                    Form1.ListView2.Items(bfilVisible).SubItems(25).Text = "0"
+                    Form1.ListView2.Items(FreeRow).SubItems(0).Text = myWidth
+                    Form1.ListView2.Items(FreeRow).SubItems(1).Text = myHeight
+                    Form1.ListView2.Items(FreeRow).SubItems(2).Text = myXPos
+                    Form1.ListView2.Items(FreeRow).SubItems(3).Text = myYPos
+                    Form1.ListView2.Items(FreeRow).SubItems(4).Text = oWidthTxt
+                    Form1.ListView2.Items(FreeRow).SubItems(5).Text = oHeightTxt
+                    Form1.ListView2.Items(FreeRow).SubItems(6).Text = firstFile
+                    Form1.ListView2.Items(FreeRow).SubItems(7).Text = Form1.bSize
+                    Form1.ListView2.Items(FreeRow).SubItems(8).Text = "0"
+                    Form1.ListView2.Items(FreeRow).SubItems(9).Text = "0"
+                    Form1.ListView2.Items(FreeRow).SubItems(10).Text = "1"
+                    Form1.ListView2.Items(FreeRow).SubItems(11).Text = Form1.vSize
+                    Form1.ListView2.Items(FreeRow).SubItems(12).Text = B02_Read.set018
+                    Form1.ListView2.Items(FreeRow).SubItems(13).Text = "0"
+                    Form1.ListView2.Items(FreeRow).SubItems(14).Text = "0"
+                    Form1.ListView2.Items(FreeRow).SubItems(15).Text = "0"
+                    Form1.ListView2.Items(FreeRow).SubItems(16).Text = "0"
+                    Form1.ListView2.Items(FreeRow).SubItems(17).Text = "0"
+                    Form1.ListView2.Items(FreeRow).SubItems(18).Text = "0"
+                    Form1.ListView2.Items(FreeRow).SubItems(19).Text = "0"
+                    Form1.ListView2.Items(FreeRow).SubItems(20).Text = "0"
+                    Form1.ListView2.Items(FreeRow).SubItems(21).Text = "0"
+                    Form1.ListView2.Items(FreeRow).SubItems(22).Text = "0"
+                    Form1.ListView2.Items(FreeRow).SubItems(23).Text = "0"
+                    Form1.ListView2.Items(FreeRow).SubItems(24).Text = "0"
+                    Form1.ListView2.Items(FreeRow).SubItems(25).Text = "0"
                 End If
 
                 'MàJ l'animation
-                Form1.EditPict(firstFile, bfilVisible)
+                Form1.EditPict(firstFile, FreeRow)
             Catch ex As Exception
                 MsgBox("An error has occured.")
             End Try
