@@ -82,10 +82,10 @@ Partial Public Class Form4
         If e.KeyCode = Keys.Enter Then
             Try
                 Dim FilePath As String
-                Dim iScale, pY, pX As Integer
+                Dim BorderSize, pY, pX As Integer
                 Dim Index As Integer
                 FilePath = PathBoxB1.Text
-                iScale = gSizeBox1.Text
+                BorderSize = gSizeBox1.Text
                 Dim BackGroundColor1 As System.Drawing.Color
                 Dim BackGroundColor2 As System.Drawing.Color
                 BackGroundColor1 = ColorButton1b.BackColor
@@ -115,7 +115,7 @@ Partial Public Class Form4
                     pX = WBoxB1.Text 'Width value.
                     pY = HBoxB1.Text 'Height value.
                 End If
-                Form1.xEditPictSize(IndexBoxB1.Text, FilePath, pX, pY, iScale, BackGroundColor1, BackGroundColor2) 'Send values to the main label field, on the other form.
+                Form1.xEditPictSize(IndexBoxB1.Text, FilePath, pX, pY, BorderSize, BackGroundColor1, BackGroundColor2) 'Send values to the main label field, on the other form.
 
                 'Save the data to the listview.
                 Index = IndexBoxB1.Text 'Get the current index.
@@ -134,10 +134,10 @@ Partial Public Class Form4
         If e.KeyCode = Keys.Enter Then
             Try
                 Dim FilePath As String
-                Dim iScale, pY, pX As Integer
+                Dim BorderSize, pY, pX As Integer
                 Dim Index As Integer
                 FilePath = PathBoxB1.Text
-                iScale = gSizeBox1.Text
+                BorderSize = gSizeBox1.Text
                 Dim BackGroundColor1 As System.Drawing.Color
                 Dim BackGroundColor2 As System.Drawing.Color
                 BackGroundColor1 = ColorButton1b.BackColor
@@ -162,7 +162,7 @@ Partial Public Class Form4
                     pX = WBoxB1.Text 'Width value.
                     pY = HBoxB1.Text 'Height value. 
                 End If
-                Form1.xEditPictSize(IndexBoxB1.Text, FilePath, pX, pY, iScale, BackGroundColor1, BackGroundColor2)
+                Form1.xEditPictSize(IndexBoxB1.Text, FilePath, pX, pY, BorderSize, BackGroundColor1, BackGroundColor2)
 
                 'Save the data to the listview.
                 Index = IndexBoxB1.Text 'Get the current index.
@@ -237,9 +237,9 @@ Partial Public Class Form4
         Try
             Dim BackGroundColor1, BackGroundColor2 As System.Drawing.Color
             Dim PhotoLocation As String
-            Dim iScale, pY, pX, Index As Integer
+            Dim BorderSize, pY, pX, Index As Integer
             PhotoLocation = PathBoxB1.Text
-            iScale = gSizeBox1.Text
+            BorderSize = gSizeBox1.Text
             BackGroundColor1 = ColorButton1b.BackColor
             BackGroundColor2 = ColorButton2b.BackColor
 
@@ -248,7 +248,7 @@ Partial Public Class Form4
             pX = WBoxB1.Text
             pY = HBoxB1.Text
 
-            Form1.xEditPictSize(IndexBoxB1.Text, PhotoLocation, pX, pY, iScale, BackGroundColor1, BackGroundColor2) 'Edit the label field on the MainForm.
+            Form1.xEditPictSize(IndexBoxB1.Text, PhotoLocation, pX, pY, BorderSize, BackGroundColor1, BackGroundColor2) 'Edit the label field on the MainForm.
 
             'Save the data to the listview.
             Index = IndexBoxB1.Text 'Get the current index.
@@ -279,9 +279,9 @@ Partial Public Class Form4
         Try
             Dim BackGroundColor1, BackGroundColor2 As System.Drawing.Color
             Dim PhotoLocation As String
-            Dim iScale, pY, pX, Index As Integer
+            Dim BorderSize, pY, pX, Index As Integer
             PhotoLocation = PathBoxB1.Text
-            iScale = gSizeBox1.Text
+            BorderSize = gSizeBox1.Text
             BackGroundColor1 = ColorButton1b.BackColor
             BackGroundColor2 = ColorButton2b.BackColor
 
@@ -290,7 +290,7 @@ Partial Public Class Form4
             pX = WBoxB1.Text
             pY = HBoxB1.Text
 
-            Form1.xEditPictSize(IndexBoxB1.Text, PhotoLocation, pX, pY, iScale, BackGroundColor1, BackGroundColor2) 'Edit the label field on the MainForm.
+            Form1.xEditPictSize(IndexBoxB1.Text, PhotoLocation, pX, pY, BorderSize, BackGroundColor1, BackGroundColor2) 'Edit the label field on the MainForm.
 
             'Save the data to the listview.
             Index = IndexBoxB1.Text 'Get the current index.
@@ -313,9 +313,9 @@ Partial Public Class Form4
         Try
             Dim BackGroundColor1, BackGroundColor2 As System.Drawing.Color
             Dim PhotoLocation As String
-            Dim iScale, Index As Integer
+            Dim BorderSize, Index As Integer
             PhotoLocation = PathBoxB1.Text
-            iScale = gSizeBox1.Text
+            BorderSize = gSizeBox1.Text
             BackGroundColor1 = ColorButton1b.BackColor
             BackGroundColor2 = ColorButton2b.BackColor
 
@@ -325,7 +325,7 @@ Partial Public Class Form4
             pX = WBoxB1.Text
             pY = HBoxB1.Text
 
-            Form1.xEditPictSize(IndexBoxB1.Text, PhotoLocation, pX, pY, iScale, BackGroundColor1, BackGroundColor2)
+            Form1.xEditPictSize(IndexBoxB1.Text, PhotoLocation, pX, pY, BorderSize, BackGroundColor1, BackGroundColor2)
 
             'Save the data to the listview.
             Index = IndexBoxB1.Text 'Get the current index.
@@ -347,9 +347,9 @@ Partial Public Class Form4
         Try
             Dim BackGroundColor1, BackGroundColor2 As System.Drawing.Color
             Dim PhotoLocation As String
-            Dim iScale, Index As Integer
+            Dim BorderSize, Index As Integer
             PhotoLocation = PathBoxB1.Text
-            iScale = gSizeBox1.Text
+            BorderSize = gSizeBox1.Text
             BackGroundColor1 = ColorButton1b.BackColor
             BackGroundColor2 = ColorButton2b.BackColor
 
@@ -358,7 +358,7 @@ Partial Public Class Form4
             Dim pX, pY As Integer
             pX = WBoxB1.Text
             pY = HBoxB1.Text
-            Form1.xEditPictSize(IndexBoxB1.Text, PhotoLocation, pX, pY, iScale, BackGroundColor1, BackGroundColor2)
+            Form1.xEditPictSize(IndexBoxB1.Text, PhotoLocation, pX, pY, BorderSize, BackGroundColor1, BackGroundColor2)
 
             'Save the data to the listview.
             Index = IndexBoxB1.Text 'Get the current index.
@@ -379,10 +379,10 @@ Partial Public Class Form4
                     MsgBox("Please set it to a value smaller than or equal to 200.") : Exit Sub
                 End If
                 Dim FilePath As String
-                Dim iScale, pY, pX As Integer
+                Dim BorderSize, pY, pX As Integer
                 Dim Index As Integer
                 FilePath = PathBoxB1.Text
-                iScale = gSizeBox1.Text
+                BorderSize = gSizeBox1.Text
                 Dim BackGroundColor1 As System.Drawing.Color
                 Dim BackGroundColor2 As System.Drawing.Color
                 BackGroundColor1 = ColorButton1b.BackColor
@@ -406,7 +406,7 @@ Partial Public Class Form4
                     pX = WBoxB1.Text 'Width value.
                     pY = HBoxB1.Text 'Height value.
                 End If
-                Form1.xEditPictSize(IndexBoxB1.Text, FilePath, pX, pY, iScale, BackGroundColor1, BackGroundColor2) 'Send values to the main label field, on the other form.
+                Form1.xEditPictSize(IndexBoxB1.Text, FilePath, pX, pY, BorderSize, BackGroundColor1, BackGroundColor2) 'Send values to the main label field, on the other form.
 
 
                 'Save the data to the listview.
@@ -517,7 +517,7 @@ Partial Public Class Form4
 
     End Sub
 
-    Private Sub TexBoxB1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBoxB1.KeyDown
+    Private Sub TextBoxB1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBoxB1.KeyDown
 
 
     End Sub

@@ -520,12 +520,12 @@ Partial Public Class Form4
             End If
 
 
-            Dim fi1 As Integer = CInt(Me.IndexBoxD1.Text)
+            Dim Index As Integer = CInt(Me.IndexBoxD1.Text)
             fc = Me.ColorButton5b.BackColor
 
             ' The style is passed as four separate flags rather than a built Font, so Form1
             ' decides how to combine them.
-            Form1.RichTextChange(fi1, FSize, FStr, fb, fi, fu, fs, fc)
+            Form1.RichTextChange(Index, FSize, FStr, fb, fi, fu, fs, fc)
         Catch ex As Exception
         End Try
 

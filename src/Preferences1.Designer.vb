@@ -54,7 +54,7 @@ Partial Class Preferences1
     Friend WithEvents CheckBox05 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox04 As System.Windows.Forms.CheckBox
     Friend WithEvents DesktopButton1 As System.Windows.Forms.Button
-    Friend WithEvents DeskopButton2 As System.Windows.Forms.Button
+    Friend WithEvents DesktopButton2 As System.Windows.Forms.Button
     Friend WithEvents RestartButton1 As System.Windows.Forms.Button
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents GroupBoxC2 As System.Windows.Forms.GroupBox

@@ -102,7 +102,7 @@ Partial Public Class Preferences1
         Me.RadioButtonB2 = New System.Windows.Forms.RadioButton()
         Me.RadioButtonB1 = New System.Windows.Forms.RadioButton()
         Me.GroupBoxB2 = New System.Windows.Forms.GroupBox()
-        Me.DeskopButton2 = New System.Windows.Forms.Button()
+        Me.DesktopButton2 = New System.Windows.Forms.Button()
         Me.SelectButtonB1 = New System.Windows.Forms.Button()
         Me.PathBoxB1 = New System.Windows.Forms.TextBox()
         Me.Label4 = New System.Windows.Forms.Label()
@@ -1202,7 +1202,7 @@ Partial Public Class Preferences1
         '
         'GroupBoxB2
         '
-        Me.GroupBoxB2.Controls.Add(Me.DeskopButton2)
+        Me.GroupBoxB2.Controls.Add(Me.DesktopButton2)
         Me.GroupBoxB2.Controls.Add(Me.SelectButtonB1)
         Me.GroupBoxB2.Controls.Add(Me.PathBoxB1)
         Me.GroupBoxB2.Controls.Add(Me.Label4)
@@ -1213,14 +1213,14 @@ Partial Public Class Preferences1
         Me.GroupBoxB2.TabStop = False
         Me.GroupBoxB2.Text = "Export file and folder"
         '
-        'DeskopButton2
+        'DesktopButton2
         '
-        Me.DeskopButton2.Location = New System.Drawing.Point(90, 50)
-        Me.DeskopButton2.Name = "DeskopButton2"
-        Me.DeskopButton2.Size = New System.Drawing.Size(60, 23)
-        Me.DeskopButton2.TabIndex = 46
-        Me.DeskopButton2.Text = "Desktop"
-        Me.DeskopButton2.UseVisualStyleBackColor = True
+        Me.DesktopButton2.Location = New System.Drawing.Point(90, 50)
+        Me.DesktopButton2.Name = "DesktopButton2"
+        Me.DesktopButton2.Size = New System.Drawing.Size(60, 23)
+        Me.DesktopButton2.TabIndex = 46
+        Me.DesktopButton2.Text = "Desktop"
+        Me.DesktopButton2.UseVisualStyleBackColor = True
         '
         'SelectButtonB1
         '

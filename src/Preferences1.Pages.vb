@@ -114,7 +114,7 @@ Partial Public Class Preferences1
         End With
     End Sub
 
-    Private Sub DeskopButton2_Click(sender As Object, e As EventArgs) Handles DeskopButton2.Click
+    Private Sub DesktopButton2_Click(sender As Object, e As EventArgs) Handles DesktopButton2.Click
         PathBoxB1.Text = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
     End Sub
 
@@ -226,8 +226,8 @@ Partial Public Class Preferences1
     ''' color, and the RGB box shows it as R,G,B with no spaces, for example 255,128,0.
     ''' </summary>
     Private Sub ColorButton1a_Click(sender As Object, e As EventArgs) Handles ColorButton1a.Click
-        Dim colorDIalog As New ColorDialog
-        With colorDIalog
+        Dim colorDialog As New ColorDialog
+        With colorDialog
             .Color = ColorButton1b.BackColor
             ' On Cancel both buttons and the RGB box keep their previous values.
             If .ShowDialog() = vbOK Then
@@ -239,8 +239,8 @@ Partial Public Class Preferences1
     End Sub
 
     Private Sub ColorButton2a_Click(sender As Object, e As EventArgs) Handles ColorButton2a.Click
-        Dim colorDIalog As New ColorDialog
-        With colorDIalog
+        Dim colorDialog As New ColorDialog
+        With colorDialog
             .Color = ColorButton2b.BackColor
             If .ShowDialog() = vbOK Then
                 ColorButton2a.BackColor = .Color
@@ -251,8 +251,8 @@ Partial Public Class Preferences1
     End Sub
 
     Private Sub ColorButton3a_Click(sender As Object, e As EventArgs) Handles ColorButton3a.Click
-        Dim colorDIalog As New ColorDialog
-        With colorDIalog
+        Dim colorDialog As New ColorDialog
+        With colorDialog
             .Color = ColorButton3b.BackColor
             If .ShowDialog() = vbOK Then
                 ColorButton3a.BackColor = .Color
@@ -263,8 +263,8 @@ Partial Public Class Preferences1
     End Sub
 
     Private Sub ColorButton4a_Click(sender As Object, e As EventArgs) Handles ColorButton4a.Click
-        Dim colorDIalog As New ColorDialog
-        With colorDIalog
+        Dim colorDialog As New ColorDialog
+        With colorDialog
             .Color = ColorButton4b.BackColor
             If .ShowDialog() = vbOK Then
                 ColorButton4a.BackColor = .Color
@@ -275,8 +275,8 @@ Partial Public Class Preferences1
     End Sub
 
     Private Sub ColorButton5a_Click(sender As Object, e As EventArgs) Handles ColorButton5a.Click
-        Dim colorDIalog As New ColorDialog
-        With colorDIalog
+        Dim colorDialog As New ColorDialog
+        With colorDialog
             .Color = ColorButton5b.BackColor
             If .ShowDialog() = vbOK Then
                 ColorButton5a.BackColor = .Color
@@ -287,8 +287,8 @@ Partial Public Class Preferences1
     End Sub
 
     Private Sub ColorButton6a_Click(sender As Object, e As EventArgs) Handles ColorButton6a.Click
-        Dim colorDIalog As New ColorDialog
-        With colorDIalog
+        Dim colorDialog As New ColorDialog
+        With colorDialog
             .Color = ColorButton6b.BackColor
             If .ShowDialog() = vbOK Then
                 ColorButton6a.BackColor = .Color
