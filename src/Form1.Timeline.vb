@@ -579,16 +579,14 @@ Partial Public Class Form1
             Throw New NullReferenceException("Error: Source not defined...")
         End If
 
-        Dim Bmp1, Bmp2 As Bitmap
+        Dim Bmp2 As Bitmap
         Dim Graph As Graphics
         Dim Path As GraphicsPath
         Dim Rec As Rectangle
         Dim Brush As PathGradientBrush
 
         ' The output grows by Border on every side. A 100x80 source with Border 5 gives 110x90.
-        ' Bmp1 only supplies that size; drawing goes to Bmp2.
-        Bmp1 = New Bitmap(Source.Width + Border * 2, Source.Height + Border * 2)
-        Bmp2 = New Bitmap(Bmp1.Width, Bmp1.Height)
+        Bmp2 = New Bitmap(Source.Width + Border * 2, Source.Height + Border * 2)
         Rec = New Rectangle(Border, Border, Source.Width, Source.Height)
         Graph = Graphics.FromImage(Bmp2)
         Path = New GraphicsPath
@@ -603,7 +601,6 @@ Partial Public Class Form1
         Brush.Dispose()
         Path.Dispose()
         Graph.Dispose()
-        Bmp1.Dispose()
 
         Return Bmp2
 
@@ -615,13 +612,12 @@ Partial Public Class Form1
             Throw New NullReferenceException("Error: Source not defined...")
         End If
 
-        Dim Bmp1, Bmp2 As Bitmap
+        Dim Bmp2 As Bitmap
         Dim Graph As Graphics
         Dim Path As GraphicsPath
         Dim Rec As Rectangle
         Dim Brush As PathGradientBrush
 
-        Bmp1 = New Bitmap(w + Border * 2, h + Border * 2)
         Bmp2 = New Bitmap(w + Border * 2, h + Border * 2)
         ' Unlike RectFrame, the source is scaled into w x h rather than kept at its own size.
         Rec = New Rectangle(Border, Border, w, h)
@@ -645,13 +641,12 @@ Partial Public Class Form1
             Throw New NullReferenceException("Error: Source not defined...")
         End If
 
-        Dim Bmp As Bitmap, Bmp2 As Bitmap
+        Dim Bmp2 As Bitmap
         Dim Graph As Graphics
         Dim Rec As Rectangle
 
 
-        Bmp = New Bitmap(Source.Width + Border * 2, Source.Height + Border * 2)
-        Bmp2 = New Bitmap(Bmp.Width, Bmp.Height)
+        Bmp2 = New Bitmap(Source.Width + Border * 2, Source.Height + Border * 2)
         Rec = New Rectangle(Border, Border, Source.Width, Source.Height)
         Graph = Graphics.FromImage(Bmp2)
         ' A flat Color1 fill replaces the gradient used by the other frame functions.
