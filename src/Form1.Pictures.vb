@@ -417,11 +417,7 @@ Partial Public Class Form1
     ''' Only the cursor is reset here, so the delete button stays visible.
     ''' </summary>
     Private Sub MyPictBox_MouseLeave(ByVal sender As Object, ByVal e As EventArgs)
-        Try
-            Me.Cursor = Cursors.Default
-        Catch ex As Exception
-
-        End Try
+        Me.Cursor = Cursors.Default
     End Sub
 
 

@@ -298,10 +298,7 @@ Partial Public Class Form1
         End Try
     End Sub
     Private Sub MyRText_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
-        Try
-            Me.Cursor = Cursors.Default
-        Catch ex As Exception
-        End Try
+        Me.Cursor = Cursors.Default
     End Sub
     Private Sub MyRText_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         If (e.Button = Windows.Forms.MouseButtons.Left) Then
